@@ -10,6 +10,22 @@ Module modCentralRoutines
     Public g_usercode As Integer = 8
     Public g_Centrename As String = ""
 
+    Public gYear As Integer = Year(Today)
+    Public gProvCD As String = ""
+    Public gStatus As Integer = 0
+    Public gApplicationName As String = "PELBELIO"
+    Public gDBName As String = "PELBELIO.mdb"
+    Public gCentreEMISNo As String = ""
+
+    '// A page that hands over to another calls setStatus before Close, so its FormClosing does not end the program
+    Public Sub setStatus()
+        gStatus = 1
+    End Sub
+
+    Public Sub resetStatus()
+        gStatus = 0
+    End Sub
+
     Public Function ListItemKeyToId(ByRef Key As String) As String
         ListItemKeyToId = Mid(Key, 2)
     End Function
@@ -52,6 +68,35 @@ Module modCentralRoutines
     Public Function IsTextNumeric(ByVal TxtBx As TextBox) As Boolean
         Dim result As Integer = 0
         Return Integer.TryParse(TxtBx.Text.Trim, result)
+    End Function
+
+    '// Keeps only the digits typed in the box
+    Public Sub TextIsInteger(ByVal TxtBx As TextBox)
+        Dim digits As String = ""
+        For Each ch As Char In TxtBx.Text
+            If Char.IsDigit(ch) Then digits &= ch
+        Next
+        If digits <> TxtBx.Text Then
+            TxtBx.Text = digits
+            TxtBx.SelectionStart = digits.Length
+        End If
+    End Sub
+
+    '// Keeps the digits, one decimal point and a leading minus
+    Public Sub TextIsDouble(ByVal TxtBx As TextBox)
+        Dim kept As String = ""
+        For Each ch As Char In TxtBx.Text
+            If Char.IsDigit(ch) Or (ch = "." And Not kept.Contains(".")) Or (ch = "-" And kept = "") Then kept &= ch
+        Next
+        If kept <> TxtBx.Text Then
+            TxtBx.Text = kept
+            TxtBx.SelectionStart = kept.Length
+        End If
+    End Sub
+
+    '// A telephone or fax number has ten digits and starts with 0
+    Public Function isTelNumber(ByVal number As String) As Boolean
+        Return number Like "0#########"
     End Function
 
     Public Function YesNoToInt(ByVal cboBox As ComboBox) As Int16

@@ -1,0 +1,12 @@
+Friend Class frmAbout
+    Inherits System.Windows.Forms.Form
+
+    Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        lblName.Text = gApplicationName
+        lblVersion.Text = "Version " & System.Windows.Forms.Application.ProductVersion
+    End Sub
+
+    Private Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,3 @@
+Friend Class frmMaintainUsers
+    Inherits System.Windows.Forms.Form
+End Class
