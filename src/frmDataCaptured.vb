@@ -99,7 +99,7 @@ Partial Friend Class frmDataCaptured
                 ExecuteNonResultQuery("DELETE * FROM tbl_Learnerenrolment WHERE NatEmis = " & cEMIS & " and datayear = " & gYear)
                 ExecuteNonResultQuery("DELETE * FROM tbl_Staffcount WHERE NatEmis = " & cEMIS & " and datayear = " & gYear)
                 ExecuteNonResultQuery("DELETE * FROM tbl_learnerlevels WHERE NatEmis = " & cEMIS & " and datayear = " & gYear)
-                SaveLogData(g_user, g_usercode, "Delete records", gEmisnumber, Now())
+                SaveLogData(g_user, g_usercode, "Delete records", cEMIS, Now())
                 MsgBox("The Centre has been successfully deleted.", MsgBoxStyle.Information)
                 ' The grid is cleared and reloaded so the three counts and the list reflect the
                 ' deletion.

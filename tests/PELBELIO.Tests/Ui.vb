@@ -46,9 +46,48 @@ Friend Module Ui
         Return path
     End Function
 
-    ' Rows of a query on the test database.
-    Function Query(ByVal sql As String) As DataTable
-        Return DataAccess.ExecuteSQL(sql)
+    ' Rows of a query on the test database, its values given as parameters (?).
+    Function Query(ByVal sql As String, ByVal ParamArray values As Object()) As DataTable
+        Dim rows As New DataTable()
+        Using connection As New SqliteConnection("Data Source=" & DataAccess.dbPath & ";Version=3;")
+            connection.Open()
+            Using command As New SqliteCommand(sql, connection)
+                For Each value As Object In values
+                    command.Parameters.Add(New SqliteParameter() With {.Value = value})
+                Next
+                Using adapter As New SqliteDataAdapter(command)
+                    adapter.Fill(rows)
+                End Using
+            End Using
+        End Using
+        Return rows
+    End Function
+
+    ' A centre in the test database.
+    Sub AddCentre(ByVal emis As Integer, ByVal name As String, ByVal province As Integer)
+        Query("INSERT INTO tbl_General_Information (NatEmis, ProvinceCD, Centres_Name, CentreType) VALUES (?, ?, ?, 1)", emis, province, name)
+    End Sub
+
+    ' A control of a form by its name, for those the form keeps private.
+    Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
+        Return CType(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    ' Raises a control's event as the user's action would, through its protected On... method.
+    Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    ' Clicks a cell of a list grid as the user does.
+    Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        Raise(grid, "OnCellContentClick", New DataGridViewCellEventArgs(column, row))
+        Raise(grid, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ' The texts of one column of a list grid, top to bottom.
+    Function Column(ByVal grid As DataGridView, ByVal index As Integer) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(index).Value)).ToArray()
     End Function
 End Module
 
