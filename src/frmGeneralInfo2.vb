@@ -828,7 +828,7 @@ Friend Class frmGeneralInfo2
     Private Sub frmGeneralInfo2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' gStatus 0 means the form is being closed directly and not by moving to another page, so
         ' the whole application ends.
-        If gStatus = 0 Then
+        If gStatus = 0 And e.CloseReason <> CloseReason.ApplicationExitCall Then
             Application.Exit()
         Else
             resetStatus()

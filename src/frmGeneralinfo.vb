@@ -425,7 +425,7 @@ Friend Class frmGeneralInfo
     Private Sub frmGeneralInfo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' A close with gStatus still 0, such as the window's own close box, exits the application.
         ' Closes from the page buttons go through setStatus first.
-        If gStatus = 0 Then
+        If gStatus = 0 And e.CloseReason <> CloseReason.ApplicationExitCall Then
             Application.Exit()
         Else
             resetStatus()

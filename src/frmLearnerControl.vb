@@ -377,7 +377,7 @@ Partial Friend Class frmLearnerControl
     Private Sub frmLearnerControl_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Closing while gStatus is 0 ends the whole application. The page buttons call setStatus
         ' before Close, and any other status is reset here.
-        If gStatus = 0 Then
+        If gStatus = 0 And e.CloseReason <> CloseReason.ApplicationExitCall Then
             System.Windows.Forms.Application.Exit()
         Else
             resetStatus()

@@ -435,7 +435,7 @@ Partial Friend Class frmLearnerInfo1
 
     Private Sub frmLearnerInfo1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing while gStatus is 0 ends the whole application; otherwise resetStatus is called.
-        If gStatus = 0 Then
+        If gStatus = 0 And e.CloseReason <> CloseReason.ApplicationExitCall Then
             Application.Exit()
 
         Else

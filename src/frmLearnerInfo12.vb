@@ -358,7 +358,7 @@ Friend Class frmLearnerInfo12
     Private Sub frmLearnerInfo12_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' With gStatus 0, closing this form ends the whole application rather than returning to
         ' another form.
-        If gStatus = 0 Then
+        If gStatus = 0 And e.CloseReason <> CloseReason.ApplicationExitCall Then
             Windows.Forms.Application.Exit()
         Else
             Call resetStatus()

@@ -171,7 +171,7 @@ Partial Public Class frmSatellite
         frmSelectSchool.Enabled = True
         ' Menu and Return call setStatus before closing. A close with gStatus 0 ends the whole
         ' application; any other value only resets the status.
-        If gStatus = 0 Then
+        If gStatus = 0 And e.CloseReason <> CloseReason.ApplicationExitCall Then
             Application.Exit()
         Else
             resetStatus()

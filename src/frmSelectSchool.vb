@@ -320,7 +320,7 @@ Friend Class frmSelectSchool
     Private Sub frmSelectSchool_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' A gStatus of 0 ends the whole application when this form closes. Every handover
         ' therefore calls setStatus before Me.Close. Any other value goes to resetStatus instead.
-        If gStatus = 0 Then
+        If gStatus = 0 And e.CloseReason <> CloseReason.ApplicationExitCall Then
             Application.Exit()
         Else
             resetStatus()

@@ -71,14 +71,23 @@ Public Class CentreListTests
     End Sub
 
     <Fact>
-    Public Sub ReturnGoesBackToTheLoginAndExitAsksFirst()
+    Public Sub ExitAsksFirstThenEndsTheProgram()
         Ui.Run(Sub()
                    Dim list As frmSelectSchool = OpenList()
-                   Using boxes As New Dialogs(DialogResult.No)
+                   Using boxes As New Dialogs(DialogResult.No, DialogResult.Yes)
                        list.cmdDone.PerformClick()
                        Assert.Equal({"Are you sure you want to exit the program?"}, boxes.Shown)
+                       Assert.True(list.Visible)
+                       list.cmdDone.PerformClick()
                    End Using
-                   Assert.True(list.Visible)
+                   Assert.True(list.IsDisposed)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReturnGoesBackToTheLogin()
+        Ui.Run(Sub()
+                   Dim list As frmSelectSchool = OpenList()
                    list.cmdReturn.PerformClick()
                    Assert.True(list.IsDisposed)
                    Assert.NotNull(Showing(Of frmPasswordExisting)())
