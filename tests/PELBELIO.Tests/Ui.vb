@@ -85,6 +85,18 @@ Friend Module Ui
         Raise(grid, "OnClick", EventArgs.Empty)
     End Sub
 
+    ' Enters a value in a sheet cell (row and column from 1) as the user does.
+    Sub Enter(ByVal grid As AxFPSpread.AxvaSpread, ByVal row As Integer, ByVal col As Integer, ByVal value As Object)
+        grid.Rows(row - 1).Cells(col - 1).Value = value
+    End Sub
+
+    ' A sheet cell's value as the pages read it.
+    Function Cell(ByVal grid As AxFPSpread.AxvaSpread, ByVal row As Integer, ByVal col As Integer) As String
+        grid.Row = row
+        grid.Col = col
+        Return grid.Value.ToString()
+    End Function
+
     ' The texts of one column of a list grid, top to bottom.
     Function Column(ByVal grid As DataGridView, ByVal index As Integer) As String()
         Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(index).Value)).ToArray()
