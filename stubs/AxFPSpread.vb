@@ -250,14 +250,13 @@ Namespace Global.AxFPSpread
         End Sub
 
         ' Enter or Tab on the sheet's last cell moves on from the sheet.
-        Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
-            Dim key As Keys = keyData And Keys.KeyCode
-            If (key = Keys.Enter Or key = Keys.Tab) AndAlso CurrentCell IsNot Nothing AndAlso
+        Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+            If (e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab) AndAlso CurrentCell IsNot Nothing AndAlso
                CurrentCell.RowIndex = RowCount - 1 AndAlso CurrentCell.ColumnIndex = ColumnCount - 1 Then
                 EndEdit()
                 RaiseEvent Advance(Me, New _DSpreadEvents_AdvanceEvent())
             End If
-            Return MyBase.ProcessDialogKey(keyData)
+            Return MyBase.ProcessDataGridViewKey(e)
         End Function
     End Class
 
