@@ -62,7 +62,7 @@ Partial Public Class frmSatellite
             oP.FontBold = False
             oP.CurrentX = 4313
             oP.CurrentY = 3030
-            oP.Print(cboProvince.Text)
+            oP.Print(txtNearestFETHO.Text)
             oP.FontBold = True
             oP.CurrentX = 140
             oP.CurrentY = 3530
@@ -206,7 +206,7 @@ Partial Public Class frmSatellite
             oP.FontBold = False
             oP.CurrentX = 3007
             oP.CurrentY = 9030
-            oP.Print(txtLocalMunicipality.Text)
+            oP.Print(txtSatelliteManager.Text)
             oP.FontBold = True
             oP.CurrentX = 140
             oP.CurrentY = 9530
@@ -222,7 +222,7 @@ Partial Public Class frmSatellite
             oP.FontBold = False
             oP.CurrentX = 3121
             oP.CurrentY = 10030
-            oP.Print(txtSatelliteTelephone.Text)
+            oP.Print(txtSatelliteFax.Text)
             oP.FontBold = True
             oP.CurrentX = 140
             oP.CurrentY = 10530

@@ -98,12 +98,13 @@ Namespace Global.AxFPSpread
         End Sub
 
         Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
-            ' Laid out in points; the page's margins come in hundredths of an inch, the grid's sizes in pixels.
+            ' Laid out in points, the grid's pixels scaled to fit the margins (given in hundredths of an
+            ' inch); the font is sized in world units, which Mono's printing draws at their true size.
             e.Graphics.PageUnit = GraphicsUnit.Point
             Dim page As New RectangleF(e.MarginBounds.Left * 0.72F, e.MarginBounds.Top * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
             Dim width As Integer = Columns.Cast(Of DataGridViewColumn)().Sum(Function(c) c.Width)
             Dim scale As Single = CSng(Math.Min(0.75, Math.Min(page.Width / width, page.Height / (RowCount * RowTemplate.Height))))
-            Using print As New Font(Font.FontFamily, Font.SizeInPoints * scale / 0.85F)
+            Using print As New Font(Font.FontFamily, Font.SizeInPoints / 0.75F * scale, Font.Style, GraphicsUnit.World)
                 Dim y As Single = page.Top
                 For r As Integer = 1 To RowCount
                     Dim x As Single = page.Left

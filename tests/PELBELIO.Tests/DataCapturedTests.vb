@@ -53,6 +53,18 @@ Public Class DataCapturedTests
     End Sub
 
     <Fact>
+    Public Sub PrintTakesTheListsVisibleColumnsAndRows()
+        Ui.Run(Sub()
+                   Dim captured As frmDataCaptured = OpenDataCaptured()
+                   captured.optStaff.Checked = True
+                   Dim table As List(Of String()) = DataGridViewPrinter.Cells(captured.centreList)
+                   Assert.Equal({"", "Emis Number", "Centre Name", "Total Staff"}, table(0))
+                   Assert.Equal({"3", "700000002", "Soweto Centre", "3"}, table(1))
+                   Assert.Equal(2, table.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeleteRemovesTheCentreAfterTwoYesAnswers()
         Ui.Run(Sub()
                    Dim captured As frmDataCaptured = OpenDataCaptured()

@@ -4,15 +4,25 @@ Imports Mono.Data.Sqlite
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' Runs a test's steps on a thread of its own, which is the program's UI thread for that test (its
-' forms' default instances live there), then disposes the forms it left open.
+' forms' default instances live there), from the state a login to Gauteng leaves, then disposes the
+' forms it left open. A message box the steps do not answer themselves fails the test.
 Friend Module Ui
 
     Sub Run(ByVal steps As Action)
         Dim failure As Exception = Nothing
+        g_user = "admin"
+        gcaptureID = 1
+        gProvCD = "7"
+        gYear = Today.Year
+        gEmisnumber = 0
+        gStatus = 0
         Dim thread As New Threading.Thread(
             Sub()
                 Try
-                    steps()
+                    Using unexpected As New Dialogs() With {.Patience = 2000}
+                        steps()
+                        If unexpected.Shown.Count > 0 Then Throw New Exception("Unexpected message: " & unexpected.Shown(0))
+                    End Using
                 Catch ex As Exception
                     failure = ex
                 Finally
@@ -110,7 +120,8 @@ Friend Class Dialogs
 
     Public ReadOnly Shown As New List(Of String)
     Private ReadOnly replies As Queue(Of Object)
-    Private ReadOnly answered As New HashSet(Of Form)
+    Private Shared ReadOnly answered As New HashSet(Of Form)
+    Private ReadOnly seen As New HashSet(Of Form)
     Private WithEvents clock As New Timer With {.Interval = 20}
 
     Public Sub New(ByVal ParamArray replies As Object())
@@ -119,7 +130,10 @@ Friend Class Dialogs
     End Sub
 
     Private Sub clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles clock.Tick
-        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso answered.Add(f)).ToList()
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not answered.Contains(f)).ToList()
+            ' A patient one leaves a box a whole tick for the test's own answers.
+            If seen.Add(box) AndAlso clock.Interval > 20 Then Continue For
+            answered.Add(box)
             Dim message As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Shown.Add(If(message IsNot Nothing, CStr(message.GetValue(box)), box.Controls.OfType(Of Label)().Select(Function(l) l.Text).FirstOrDefault()))
             Dim reply As Object = If(replies.Count > 0, replies.Dequeue(), DialogResult.OK)
@@ -130,6 +144,13 @@ Friend Class Dialogs
             box.DialogResult = CType(reply, DialogResult)
         Next
     End Sub
+
+    ' How long a box waits before this answers it, in milliseconds.
+    Public WriteOnly Property Patience As Integer
+        Set(ByVal value As Integer)
+            clock.Interval = value
+        End Set
+    End Property
 
     Public Sub Dispose() Implements IDisposable.Dispose
         clock.Dispose()
