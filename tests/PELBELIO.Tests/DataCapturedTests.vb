@@ -64,6 +64,49 @@ Public Class DataCapturedTests
                End Sub)
     End Sub
 
+    ' Exports the list with one option to Centres.xls in a new folder, and gives the file's rows.
+    Private Shared Function Export(ByVal captured As frmDataCaptured, ByVal choice As RadioButton) As String()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        choice.Checked = True
+        captured.FolderBrowserDialog1.SelectedPath = folder
+        Using boxes As New Dialogs(DialogResult.OK, DialogResult.No)
+            captured.cmdExport.PerformClick()
+            Assert.Equal("Process completed, Would you like to open file?", boxes.Shown.Last())
+        End Using
+        Return IO.File.ReadAllLines(IO.Path.Combine(folder, "Centres.xls"))
+    End Function
+
+    <Fact>
+    Public Sub ExportWritesTheListWithTheChosenColumns()
+        Ui.Run(Sub()
+                   Dim captured As frmDataCaptured = OpenDataCaptured()
+                   Assert.Equal({vbTab & "Emis Number" & vbTab & "Centre Name" & vbTab & "Level",
+                                 "1" & vbTab & "700000001" & vbTab & "Alexandra Centre" & vbTab & "Public Centre",
+                                 "2" & vbTab & "700000003" & vbTab & "Benoni Centre" & vbTab & "Private Centre",
+                                 "3" & vbTab & "700000002" & vbTab & "Soweto Centre" & vbTab & "Public Centre"}, Export(captured, captured.optGen))
+                   Assert.Equal(vbTab & "Emis Number" & vbTab & "Centre Name" & vbTab & "Enrolment Total" & vbTab & "Age Total", Export(captured, captured.optLearner)(0))
+                   Assert.Equal({vbTab & "Emis Number" & vbTab & "Centre Name" & vbTab & "Total Staff",
+                                 "3" & vbTab & "700000002" & vbTab & "Soweto Centre" & vbTab & "3"}, Export(captured, captured.optStaff))
+                   Assert.Null(Showing(Of Exporting)())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CancellingTheFolderWritesNothing()
+        Ui.Run(Sub()
+                   Dim captured As frmDataCaptured = OpenDataCaptured()
+                   Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+                   IO.Directory.CreateDirectory(folder)
+                   captured.FolderBrowserDialog1.SelectedPath = folder
+                   Using boxes As New Dialogs(DialogResult.Cancel)
+                       captured.cmdExport.PerformClick()
+                   End Using
+                   Assert.Empty(IO.Directory.GetFiles(folder))
+                   Assert.Null(Showing(Of Exporting)())
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub DeleteRemovesTheCentreAfterTwoYesAnswers()
         Ui.Run(Sub()

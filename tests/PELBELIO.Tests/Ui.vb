@@ -130,6 +130,9 @@ Friend Class Dialogs
     End Sub
 
     Private Sub clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles clock.Tick
+        ' A dialog shown again (a common dialog keeps its window) is a new box.
+        answered.RemoveWhere(Function(f) Not f.Visible)
+        seen.RemoveWhere(Function(f) Not f.Visible)
         For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not answered.Contains(f)).ToList()
             ' A patient one leaves a box a whole tick for the test's own answers.
             If seen.Add(box) AndAlso clock.Interval > 20 Then Continue For
