@@ -68,6 +68,19 @@ Module DataAccess
         End Try
     End Sub
 
+    '// Runs a statement whose values are given as parameters, in the order of its ? marks
+    Public Sub ExecuteCommand(ByVal command As String, ByVal ParamArray values As Object())
+        Using connection As New OleDbConnection(ConnectionString(dbPath))
+            connection.Open()
+            Using sqlCommand As New OleDbCommand(command, connection)
+                For Each value As Object In values
+                    sqlCommand.Parameters.AddWithValue("?", value)
+                Next
+                sqlCommand.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     Public Function Validation(ByRef username As String, ByRef password As String) As Boolean
         Dim match As Boolean = False
         Dim sqlStr As String

@@ -76,7 +76,7 @@ Namespace Global.System.Data.OleDb
                         End Using
                     End Using
                 Catch ex As SqliteException
-                    Throw New OleDbException(ex.Message, If(ex.Message.Contains("no such table"), -2147217865, -2147467259))
+                    Throw OleDbException.From(ex)
                 End Try
                 result = table
             End If
@@ -88,12 +88,55 @@ Namespace Global.System.Data.OleDb
         End Sub
     End Class
 
+    ' Runs its statement with its parameters, given in order for the ? marks.
+    Public Class OleDbCommand
+        Implements IDisposable
+
+        Private ReadOnly commandText As String
+        Private ReadOnly connection As OleDbConnection
+        Public ReadOnly Property Parameters As New OleDbParameterCollection
+
+        Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
+            commandText = cmdText
+            Me.connection = connection
+        End Sub
+
+        Public Function ExecuteNonQuery() As Integer
+            Using command As New SqliteCommand(JetToSqlite(commandText), connection.Database)
+                For Each value As Object In Parameters.Values
+                    command.Parameters.Add(New SqliteParameter() With {.Value = value})
+                Next
+                Try
+                    Return command.ExecuteNonQuery()
+                Catch ex As SqliteException
+                    Throw OleDbException.From(ex)
+                End Try
+            End Using
+        End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+    End Class
+
+    Public Class OleDbParameterCollection
+        Friend ReadOnly Values As New List(Of Object)
+
+        Public Sub AddWithValue(ByVal parameterName As String, ByVal value As Object)
+            Values.Add(value)
+        End Sub
+    End Class
+
     Public Class OleDbException
         Inherits Runtime.InteropServices.ExternalException
 
         Public Sub New(ByVal message As String, ByVal errorCode As Integer)
             MyBase.New(message, errorCode)
         End Sub
+
+        ' Jet's code for a missing table is the one the program looks for.
+        Friend Shared Function From(ByVal ex As SqliteException) As OleDbException
+            Return New OleDbException(ex.Message, If(ex.Message.Contains("no such table"), -2147217865, -2147467259))
+        End Function
     End Class
 
     Friend Module JetSql
