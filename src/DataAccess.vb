@@ -107,6 +107,7 @@ Module DataAccess
             password = ""
         Else
             match = True ' Password Correct
+            g_usercode = rowuserCode
         End If
         Return match
     End Function

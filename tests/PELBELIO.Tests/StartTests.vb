@@ -66,6 +66,7 @@ Public Class StartTests
                    Assert.NotNull(Showing(Of frmSelectSchool)())
                    Assert.True(loginForm.IsDisposed)
                    Assert.Equal("admin", g_user)
+                   Assert.Equal(1, g_usercode)
                    Assert.Equal(1, gcaptureID)
                End Sub)
     End Sub

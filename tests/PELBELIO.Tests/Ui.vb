@@ -4,13 +4,15 @@ Imports Mono.Data.Sqlite
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' Runs a test's steps on a thread of its own, which is the program's UI thread for that test (its
-' forms' default instances live there), from the state a login to Gauteng leaves, then disposes the
+' forms' default instances live there), from the state a login to Gauteng leaves (but the user code,
+' as the program starts it), then disposes the
 ' forms it left open. A message box the steps do not answer themselves fails the test.
 Friend Module Ui
 
     Sub Run(ByVal steps As Action)
         Dim failure As Exception = Nothing
         g_user = "admin"
+        g_usercode = 8
         gcaptureID = 1
         gProvCD = "7"
         gYear = Today.Year
