@@ -7,7 +7,7 @@ Public Class DataGridViewPrinter
     Private ReadOnly table As List(Of String())
     Private ReadOnly widths As Single()
     Private ReadOnly titles As New List(Of String)
-    Private gridFont As Font
+    Private ReadOnly gridFont As Font
     Private nextRow As Integer = 1
 
     Private Sub New(ByVal grid As DataGridView, ByVal withTitle As Boolean, ByVal title As String, ByVal subTitle As String)

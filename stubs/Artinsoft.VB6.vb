@@ -72,7 +72,6 @@ Namespace Global.Artinsoft.VB6.Utils
     Public Class MemoryHelper
         Public Shared Sub ReleaseMemory()
             GC.Collect()
-            GC.WaitForPendingFinalizers()
         End Sub
     End Class
 End Namespace
