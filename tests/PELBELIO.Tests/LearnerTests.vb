@@ -97,6 +97,7 @@ Public Class LearnerTests
                    Enrolment(2, 4, 6)
                    Dim page As frmLearnerInfo12 = Global.PELBELIO.My.MyProject.Forms.frmLearnerInfo12
                    page.Show()
+                   Assert.Equal({"=>" & (gYear - 15), "<=" & (gYear - 56)}, {Cell(page.gridLearners, 3, 1), Cell(page.gridLearners, 44, 1)})
                    Enter(page.gridLearners, 10, 6, "4")
                    Assert.Equal("2", Cell(page.gridLearners, 47, 6))
                    Using boxes As New Dialogs(DialogResult.No)
@@ -109,6 +110,11 @@ Public Class LearnerTests
                    End Using
                    Assert.Equal({4L, 2L, 22L, 4L}, Query("SELECT LevelCD, GenderCD, AgeinYears, CellValue FROM tbl_LearnerAges").Rows(0).ItemArray)
                    Assert.Equal(1, Query("SELECT * FROM DataLogTable WHERE DataTable = 'tbl_LearnerAges - Female'").Rows.Count)
+                   page.cmdMenu.PerformClick()
+                   gEmisnumber = 700000009
+                   page = Global.PELBELIO.My.MyProject.Forms.frmLearnerInfo12
+                   page.Show()
+                   Assert.Equal({"4", "6"}, {Cell(page.gridLearners, 10, 6), Cell(page.gridLearners, 46, 6)})
                End Sub)
     End Sub
 End Class
