@@ -7,7 +7,6 @@ Public Class CentreListTests
         AddCentre(700000001, "Alexandra Centre", 7)
         AddCentre(710000003, "Benoni Centre", 7)
         AddCentre(300000001, "Kimberley Centre", 3)
-        gProvCD = "7"
         Dim list As frmSelectSchool = Global.PELBELIO.My.MyProject.Forms.frmSelectSchool
         list.Show()
         Return list

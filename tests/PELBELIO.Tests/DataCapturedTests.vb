@@ -14,9 +14,6 @@ Public Class DataCapturedTests
         Next
         Query("INSERT INTO tbl_LearnerLevels (NatEMIS, ProvinceCD, CaptureCD, LevelCD, CellValue, DataYear) VALUES (700000002, 7, 1, 1, 0, ?)", gYear)
         Query("INSERT INTO tbl_StaffCount (NatEMIS, StaffCategoryCD, GenderCD, RemunerationCD, DurationCD, AppointmentNatureCD, DataYear, Quantity, CaptureCD) VALUES (700000002, 1, 1, 1, 1, 1, ?, 3, 1)", gYear)
-        gProvCD = "7"
-        gcaptureID = 1
-        g_user = "admin"
         Dim list As frmSelectSchool = Global.PELBELIO.My.MyProject.Forms.frmSelectSchool
         list.Show()
         list.cmdVerification.PerformClick()

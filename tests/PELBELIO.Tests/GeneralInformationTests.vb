@@ -2,7 +2,6 @@
 Public Class GeneralInformationTests
 
     Private Shared Function OpenPage(ByVal emis As Integer) As frmGeneralInfo2
-        gProvCD = "7"
         gEmisnumber = emis
         Dim page As frmGeneralInfo2 = Global.PELBELIO.My.MyProject.Forms.frmGeneralInfo2
         page.Show()
@@ -40,7 +39,6 @@ Public Class GeneralInformationTests
     Public Sub SavesACentreAndLoadsItAgain()
         Ui.Run(Sub()
                    NewDatabase()
-                   g_user = "admin"
                    Dim page As frmGeneralInfo2 = OpenPage(700000009)
                    FillIn(page)
                    Assert.Equal(Color.Yellow, page.cmdSave.BackColor)

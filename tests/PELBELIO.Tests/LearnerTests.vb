@@ -3,10 +3,7 @@ Public Class LearnerTests
 
     Private Shared Sub Centre()
         NewDatabase()
-        g_user = "admin"
         gEmisnumber = 700000009
-        gProvCD = "7"
-        gcaptureID = 1
     End Sub
 
     Private Shared Function OpenEnrolment() As frmLearnerControl

@@ -4,7 +4,6 @@ Public Class SatelliteTests
     Private Shared Function OpenSatellites() As frmSatellite
         NewDatabase()
         AddCentre(700000009, "Tembisa Centre", 7)
-        gProvCD = "7"
         gEmisnumber = 700000009
         Dim page As frmSatellite = Global.PELBELIO.My.MyProject.Forms.frmSatellite
         page.txtCentreName.Text = "Tembisa Centre"

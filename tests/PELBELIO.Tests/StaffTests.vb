@@ -3,7 +3,6 @@ Public Class StaffTests
 
     Private Shared Function OpenStaff() As frmGeneralInfo
         gEmisnumber = 700000009
-        gcaptureID = 1
         Dim page As frmGeneralInfo = Global.PELBELIO.My.MyProject.Forms.frmGeneralInfo
         page.Show()
         Return page
@@ -13,7 +12,6 @@ Public Class StaffTests
     Public Sub SavesTheFiguresAndShowsThemAgain()
         Ui.Run(Sub()
                    NewDatabase()
-                   g_user = "admin"
                    Dim page As frmGeneralInfo = OpenStaff()
                    Assert.NotEqual(Color.Yellow, page.cmdSave.BackColor)
                    Enter(page.gridStaff, 5, 4, "3")

@@ -59,7 +59,6 @@ Public Class StartTests
     Public Sub TheRightPasswordReachesTheCentreList()
         Ui.Run(Sub()
                    NewDatabase()
-                   gProvCD = "7"
                    Dim loginForm As frmPasswordExisting = Global.PELBELIO.My.MyProject.Forms.frmPasswordExisting
                    loginForm.Show()
                    LogIn(loginForm, "admin", "admin123")
