@@ -33,4 +33,4 @@ CREATE TABLE tbl_Satellite (ProvinceCD INTEGER, NatEMIS INTEGER, Centre_Name TEX
   Satellite_Manager TEXT, Satellite_Telephone TEXT, Satellite_Fax TEXT, Manager_Telephone TEXT, Satellite_Email TEXT,
   Satellite_Internet INTEGER, Morning INTEGER, Afternoon INTEGER, Evening INTEGER, Satellite_Days TEXT,
   Satellite_Hours TEXT, Satellite_Computer INTEGER, Satellite_Longitude TEXT, Satellite_Latitude TEXT, Updated TEXT,
-  Satellite_Minutes TEXT);
+  Satellite_Minutes TEXT, PRIMARY KEY (NatEMIS, Centre_Name, Satellite_Name));

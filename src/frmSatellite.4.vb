@@ -51,9 +51,6 @@ Partial Public Class frmSatellite
 
     Private Sub satelliteList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles satelliteList.Click
 
-        ' The fields are locked before the unsaved check. Whichever way the user answers, the
-        ' newly selected record opens read-only until Update or New is pressed.
-        disableForm()
         ' A yellow Save button is the form's only unsaved-changes flag. Every edit handler below
         ' sets it, and loading, clearing or saving resets it.
         If cmdSave.BackColor = Color.Yellow Then
@@ -73,7 +70,9 @@ Partial Public Class frmSatellite
         Else
             cmdSave.Enabled = False
         End If
-
+        ' The fields are locked after the unsaved check. Whichever way the user answers, the
+        ' newly selected record opens read-only until Update or New is pressed.
+        disableForm()
 
         ' The satellite name is read from column 1 of the current row. That value is used both to
         ' load the details and as the key in the lookup below.

@@ -131,4 +131,45 @@ Public Class SatelliteTests
                    Assert.Equal(0, Satellites().Rows.Count)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SwitchingAwayFromAnUnsavedEditAsksAndNoSavesIt()
+        Ui.Run(Sub()
+                   Dim page As frmSatellite = OpenSatellites()
+                   FillIn(page)
+                   Save(page)
+                   FillIn(page)
+                   page.txtSatelliteName.Text = "Rabie Ridge"
+                   Save(page)
+                   ClickCell(page.satelliteList, 0, 1)
+                   page.cmdUpdateSatellite.PerformClick()
+                   page.txtSatelliteManager.Text = "N. Dlamini"
+                   Using boxes As New Dialogs(DialogResult.No)
+                       ClickCell(page.satelliteList, 1, 1)
+                       Assert.Equal({"You have NOT saved your data. Are you sure you want to switch without saving?"}, boxes.Shown)
+                   End Using
+                   Assert.Equal("N. Dlamini", Query("SELECT Satellite_Manager FROM tbl_Satellite WHERE Satellite_Name = 'Ivory Park'").Rows(0)(0))
+                   Assert.False(page.txtSatelliteName.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASatelliteNameIsStoredOnce()
+        Ui.Run(Sub()
+                   Dim page As frmSatellite = OpenSatellites()
+                   FillIn(page)
+                   Save(page)
+                   FillIn(page)
+                   Save(page)
+                   Assert.Equal({"Ivory Park"}, Column(page.satelliteList, 1))
+                   FillIn(page)
+                   page.txtSatelliteName.Text = "Rabie Ridge"
+                   Save(page)
+                   ClickCell(page.satelliteList, 1, 1)
+                   page.cmdUpdateSatellite.PerformClick()
+                   page.txtSatelliteName.Text = "Ivory Park"
+                   Assert.Equal({"The Satellite you are trying to save already exists."}, Save(page))
+                   Assert.Equal({"Ivory Park", "Rabie Ridge"}, Satellites().Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Satellite_Name"))).OrderBy(Function(n) n))
+               End Sub)
+    End Sub
 End Class

@@ -90,11 +90,11 @@ Friend Module Ui
         target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
     End Sub
 
-    ' Clicks a cell of a list grid as the user does.
+    ' Clicks a cell of a list grid as the user does: the grid's Click comes before the cell's.
     Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer)
         grid.CurrentCell = grid.Rows(row).Cells(column)
-        Raise(grid, "OnCellContentClick", New DataGridViewCellEventArgs(column, row))
         Raise(grid, "OnClick", EventArgs.Empty)
+        Raise(grid, "OnCellContentClick", New DataGridViewCellEventArgs(column, row))
     End Sub
 
     ' Enters a value in a sheet cell (row and column from 1) as the user does.
