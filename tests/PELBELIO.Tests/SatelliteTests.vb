@@ -11,9 +11,9 @@ Public Class SatelliteTests
         Return page
     End Function
 
-    Private Shared Sub FillIn(ByVal page As frmSatellite)
+    Private Shared Sub FillIn(ByVal page As frmSatellite, Optional ByVal name As String = "Ivory Park")
         page.cmdNew_Satellite.PerformClick()
-        page.txtSatelliteName.Text = "Ivory Park"
+        page.txtSatelliteName.Text = name
         page.cboProvince.Text = "Gauteng"
         page.txtTownOrCityOrVillage.Text = "Ivory Park"
         page.txtPostalCode2.Text = "1689"
@@ -138,8 +138,7 @@ Public Class SatelliteTests
                    Dim page As frmSatellite = OpenSatellites()
                    FillIn(page)
                    Save(page)
-                   FillIn(page)
-                   page.txtSatelliteName.Text = "Rabie Ridge"
+                   FillIn(page, "Rabie Ridge")
                    Save(page)
                    ClickCell(page.satelliteList, 0, 1)
                    page.cmdUpdateSatellite.PerformClick()
@@ -162,8 +161,7 @@ Public Class SatelliteTests
                    FillIn(page)
                    Save(page)
                    Assert.Equal({"Ivory Park"}, Column(page.satelliteList, 1))
-                   FillIn(page)
-                   page.txtSatelliteName.Text = "Rabie Ridge"
+                   FillIn(page, "Rabie Ridge")
                    Save(page)
                    ClickCell(page.satelliteList, 1, 1)
                    page.cmdUpdateSatellite.PerformClick()
