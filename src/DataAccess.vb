@@ -8,6 +8,7 @@ Module DataAccess
 
     Public Sub OpenConn()
         Try
+            cn.ConnectionString = ConnectionString(dbPath)
             cn.Open()
         Catch ex As Exception
             MsgBox("Could not Establish a Connection with the Database")
@@ -31,6 +32,7 @@ Module DataAccess
             data_adapter.Dispose()
         Catch db_ex As OleDbException When db_ex.ErrorCode = -2147217865
             MsgBox("Cannot find source table in database to execute command.")
+            Throw
         Catch ex As Exception
             If InStr(ex.Message, "(2 GB)") > 0 Then
                 MsgBox("Table exceeds maximum Access size (2GB) or not enough temporary space on disk.")
@@ -56,6 +58,7 @@ Module DataAccess
             data_adapter.Dispose()
         Catch db_ex As OleDbException When db_ex.ErrorCode = -2147217865
             MsgBox("Cannot find source table in database to execute command.")
+            Throw
         Catch ex As Exception
             If InStr(ex.Message, "(2 GB)") > 0 Then
                 MsgBox("Table exceeds maximum Access size (2GB) or not enough temporary space on disk.")
@@ -100,7 +103,7 @@ Module DataAccess
         If rowuserPassword <> "" Or rowuserCode <> "" Then
             Encode_Decode_Password(rowuserPassword, rowuserCode)
         End If
-        If rowuserPassword <> password Then ' Incorrect Password entereds
+        If data_table.Rows.Count = 0 Or rowuserPassword <> password Then ' Unknown user or incorrect password entered
             match = False
             rowuserCode = 0
             username = ""

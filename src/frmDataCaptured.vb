@@ -74,6 +74,10 @@ Partial Friend Class frmDataCaptured
     Private Sub cmdChangeEMIS_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdChangeEMIS.Click
         ' frmEmisNumber reads the centre to change from gCentreEMISNo, taken from column 1 of the
         ' current row.
+        If centreList.CurrentRow Is Nothing Then
+            MsgBox("Please select a centre to change.")
+            Exit Sub
+        End If
         gCentreEMISNo = centreList.Rows(centreList.CurrentRow.Index).Cells(1).Value
         frmEmisNumber.Show()
     End Sub
@@ -216,7 +220,7 @@ Partial Friend Class frmDataCaptured
             Else
                 Exporting.Close()
                 sheet.Delete()
-
+                Cursor = System.Windows.Forms.Cursors.Arrow
                 Exit Sub
             End If
 
@@ -225,6 +229,9 @@ Partial Friend Class frmDataCaptured
             workBook.Close()
 
         Catch ex As Exception
+            Exporting.Close()
+            Cursor = System.Windows.Forms.Cursors.Arrow
+            MsgBox("The file could not be saved. " & ex.Message, MsgBoxStyle.Critical)
             Exit Sub
         End Try
         Exporting.Close()
@@ -234,6 +241,7 @@ Partial Friend Class frmDataCaptured
 
             Process.Start(savePath & "\Centres.xls")
         Else
+            Cursor = System.Windows.Forms.Cursors.Arrow
             Exit Sub
         End If
 

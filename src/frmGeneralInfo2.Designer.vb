@@ -560,7 +560,7 @@ Partial Class frmGeneralInfo2
         'latitude
         '
         Me.latitude.Location = New System.Drawing.Point(452, 634)
-        Me.latitude.MaxLength = 10
+        Me.latitude.MaxLength = 11
         Me.latitude.Name = "latitude"
         Me.latitude.Size = New System.Drawing.Size(147, 20)
         Me.latitude.TabIndex = 32

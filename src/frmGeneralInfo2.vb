@@ -108,17 +108,14 @@ Friend Class frmGeneralInfo2
                     MsgBox("Please Insert AET CENTRE name to continue.")
                     Exit Sub
                 End If
-                ' This path checks only the centre name and the physical town and code. The postal
-                ' code, telephone and coordinate checks in cmdSave_Click are not run before saving
-                ' here.
                 If TownOrCityOrVillage.Text = "" Or PostalCode2.Text = "" Then
                     MsgBox("You must complete the physical address of the centre before you can save your data.")
 
                 Else
-                    ' saveGeneralInformation shows its own message on a failed query and returns
-                    ' normally, so the log entry and the page change below still run.
-                    saveGeneralInformation()
-                    SaveLogData(g_user, g_usercode, "tbl_General_Information", gEmisnumber, Now)
+                    ' cmdSave_Click runs every check of Save, then saves and logs. The Save button
+                    ' stays yellow when a check or the save fails, and the page then stays open.
+                    cmdSave_Click(cmdSave, EventArgs.Empty)
+                    If cmdSave.BackColor = System.Drawing.Color.Yellow Then Exit Sub
                     frmGeneralInfo.Show()
                     ' Order matters here. FormClosing calls Application.Exit when gStatus is 0, so
                     ' setStatus has to run before Close for the page being shown to stay open.
@@ -284,6 +281,7 @@ Friend Class frmGeneralInfo2
         If IsNumeric(Trim(longitude.Text)) Then
             'OK - Do nothing
         Else
+            Cursor = System.Windows.Forms.Cursors.Arrow
             MsgBox("The Longitude you have entered is not a valid number.", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -291,6 +289,7 @@ Friend Class frmGeneralInfo2
         ' With Option Strict Off the text is converted to Double for the comparison. The accepted
         ' range is above 15.999999 and below 34, so 16.0 and 33.9 both pass.
         If longitude.Text <= 15.999999 Or longitude.Text >= 34 Then
+            Cursor = System.Windows.Forms.Cursors.Arrow
             MsgBox("Longitude value must be between 16 and 33.", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -298,6 +297,7 @@ Friend Class frmGeneralInfo2
         If IsNumeric(Trim(latitude.Text)) Then
             'OK - Do nothing
         Else
+            Cursor = System.Windows.Forms.Cursors.Arrow
             MsgBox("The Latitude you have entered is not a valid number.", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -305,19 +305,20 @@ Friend Class frmGeneralInfo2
         ' The accepted range is above -35.000001 and below -21.999999, so -35 and -22 both pass
         ' and -21.5 is rejected.
         If latitude.Text <= -35.000001 Or latitude.Text >= -21.999999 Then
+            Cursor = System.Windows.Forms.Cursors.Arrow
             MsgBox("Latitude value must be between -35 and -22.", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
 
-        saveGeneralInformation()
-        SaveLogData(g_user, g_usercode, "tbl_General_Information", gEmisnumber, Now)
+        ' Only a save that went through is logged.
+        If saveGeneralInformation() Then SaveLogData(g_user, g_usercode, "tbl_General_Information", gEmisnumber, Now)
         Cursor = System.Windows.Forms.Cursors.Arrow
 
     End Sub
 
 
-    Private Sub saveGeneralInformation()
+    Private Function saveGeneralInformation() As Boolean
         'Validation has been carried out and this code will attempt to insert the data
 
 
@@ -392,13 +393,13 @@ Friend Class frmGeneralInfo2
                   SqlText(PrivateBag.Text) & "', '" & SqlText(PostOffice.Text) & "', '" & SqlText(Building.Text) & "', " & centreTypeCode & ", '" & SqlText(LocalMunicipality.Text) & "', '" & SqlText(TownOrCityOrVillage.Text) & "', '" & _
                   SqlText(TownOrCity.Text) & "',  '" & SqlText(longitude.Text) & "', '" & SqlText(latitude.Text) & "', " & CInt(YesNoToInt(cboInternetAccess)) & ", " & CInt(YesNoToInt(cboMorning)) & ", " & _
                   CInt(YesNoToInt(cboAfternoon)) & ", " & CInt(YesNoToInt(cboEvening)) & ", " & nodpw & ", '" & SqlText(nohpd) & "', " & CInt(YesNoToInt(cboComputer)) & ")"
-            ' On failure Exit Sub skips the colour reset below, so cmdSave stays yellow and the
+            ' On failure Return False skips the colour reset below, so cmdSave stays yellow and the
             ' page still counts as unsaved.
             Try
                 DataAccess.ExecuteNonResultQuery(sql)
             Catch ex As Exception
                 MsgBox("The Centre was not successfully saved.")
-                Exit Sub
+                Return False
             End Try
 
         Else
@@ -418,7 +419,7 @@ Friend Class frmGeneralInfo2
                 DataAccess.ExecuteNonResultQuery(sql)
             Catch ex As Exception
                 MsgBox("The Centre was not successfully saved.")
-                Exit Sub
+                Return False
             End Try
 
         End If
@@ -426,7 +427,8 @@ Friend Class frmGeneralInfo2
         ' Only a successful INSERT or UPDATE reaches this line and marks the page as saved.
         cmdSave.BackColor = System.Windows.Forms.Control.DefaultBackColor
         Cursor = System.Windows.Forms.Cursors.Arrow
-    End Sub
+        Return True
+    End Function
 
     Private Sub frmGeneralInfo2_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         'UPGRADE_WARNING: Form event frmGeneralInfo.Activate has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="2EED02CB-5C0E-4DC1-AE26-4A0ADAFE15C4"'
@@ -1148,7 +1150,7 @@ Friend Class frmGeneralInfo2
             ' The page is sent to the printer only when EndDoc is called.
             objGrid.EndDoc()
         Catch ex As Exception
-
+            MsgBox("The page could not be printed. " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub

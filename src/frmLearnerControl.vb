@@ -308,8 +308,8 @@ Partial Friend Class frmLearnerControl
 
     Private Sub getLearnerData()
 
-        ' Clears only the count rows from column 2 onward; row 4 is not cleared here.
-        gridlearners.ClearRange(2, 5, 10, 7, True)
+        ' Clears the check boxes of row 4 and the count rows from column 2 onward.
+        gridlearners.ClearRange(2, 4, 10, 7, True)
         Dim Sql As String
         Sql = "SELECT * FROM tbl_LearnerEnrolment Where NatEMIS = " & gEmisnumber & "  and  DataYear = " & gYear & " and captureCD = " & gcaptureID
 

@@ -63,10 +63,10 @@ Partial Friend Class frmLearnerInfo1
     Private Sub cmdMenu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdMenu.Click
 		If cmdSave.BackColor = Color.Yellow Then
 			If MsgBox("You have NOT saved your data. Are you sure you want to exit without saving?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.No Then 
-                ' Answering No here means save first, then leave. Every cell in row 49, columns
-                ' 3-10, has to be 0 for the save to go ahead without a further prompt. A cell CInt
-                ' cannot read counts as 0, and the loop stops at the first non-zero cell.
-                Dim j As Integer = 49
+                ' Answering No here means save first, then leave. Every cell in the balance row 47,
+                ' columns 3-10, has to be 0 for the save to go ahead without a further prompt. A cell
+                ' CInt cannot read counts as 0, and the loop stops at the first non-zero cell.
+                Dim j As Integer = 47
                 Dim Item As Integer
                 Dim flag As Boolean
                 For Column As Integer = 3 To 10
@@ -124,7 +124,7 @@ Partial Friend Class frmLearnerInfo1
 	Private Sub cmdNext_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNext.Click
 		If cmdSave.BackColor = Color.Yellow Then
 			If MsgBox("You have NOT saved your data. Are you sure you want to exit without saving?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.No Then 
-                Dim j As Integer = 49
+                Dim j As Integer = 47
                 Dim Item As Integer
                 Dim flag As Boolean
                 For Column As Integer = 3 To 10
@@ -172,7 +172,7 @@ Partial Friend Class frmLearnerInfo1
     Private Sub cmdPrevious_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPrevious.Click
         If cmdSave.BackColor = Color.Yellow Then
             If MsgBox("You have NOT saved your data. Are you sure you want to exit without saving?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.No Then 
-                Dim j As Integer = 49
+                Dim j As Integer = 47
                 Dim Item As Integer
                 Dim flag As Boolean
                 For Column As Integer = 3 To 10
@@ -240,8 +240,8 @@ Partial Friend Class frmLearnerInfo1
     End Sub
 	
 	Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
-        ' The Save button checks row 47, while the navigation buttons check row 49. In both cases
-        ' the save goes ahead without a prompt only when all of columns 3-10 in that row are 0.
+        ' The Save button and the navigation buttons check the balance row 47. The save goes ahead
+        ' without a prompt only when all of columns 3-10 in that row are 0.
         Dim j As Integer = 47
         Dim Item As Integer
         Dim flag As Boolean
@@ -267,6 +267,7 @@ Partial Friend Class frmLearnerInfo1
             If MsgBox("Your totals do not balance the control table. Are you sure you want to continue?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.Yes Then
                 saveLearnerInfo1()
             Else
+                Me.Cursor = System.Windows.Forms.Cursors.Arrow
                 Exit Sub
             End If
         End If
@@ -276,9 +277,9 @@ Partial Friend Class frmLearnerInfo1
     End Sub
 
     ''' <summary>
-    ''' Replaces this centre's male counts for the year: deletes its stored rows, then inserts one
-    ''' row per grid cell in rows 3-44, columns 3-10 that is neither "0" nor empty. Such cells get
-    ''' no row, and loading leaves them cleared.
+    ''' Replaces this centre's male counts for the year and capture: deletes its stored rows, then
+    ''' inserts one row per grid cell in rows 3-44, columns 3-10 that is neither "0" nor empty. Such
+    ''' cells get no row, and loading leaves them cleared.
     ''' </summary>
     Private Sub saveLearnerInfo1()
         Dim NDYear As Integer
@@ -289,7 +290,7 @@ Partial Friend Class frmLearnerInfo1
 
         Yearofbirth = 15
         NDYear = (gYear) - Yearofbirth
-        DataAccess.ExecuteNonResultQuery("Delete * from tbl_LearnerAges where NatEMis = " & CInt(gEmisnumber) & " and gendercd = 1 and ProvinceCD = " & gProvCD & " and datayear = " & gYear)
+        DataAccess.ExecuteNonResultQuery("Delete * from tbl_LearnerAges where NatEMis = " & CInt(gEmisnumber) & " and gendercd = 1 and ProvinceCD = " & gProvCD & " and datayear = " & gYear & " and captureCD = " & gcaptureID)
         For Row As Integer = 3 To 44 Step 1
             For Column As Integer = 3 To 10 Step 1
                 Gender = Column - 2

@@ -50,8 +50,8 @@ Friend Class frmLearnerInfo12
                 Dim validValue As Boolean
                 Dim rowvalue As Integer
                 Dim colvalue As Integer
-                ' The unsaved-data check on leaving reads row 49, not the row 47 that Save reads.
-                rowvalue = 49
+                ' The unsaved-data check on leaving reads the balance row 47, as Save does.
+                rowvalue = 47
                 For colvalue = 3 To 10
                     Me.gridLearners.Row = rowvalue
                     Me.gridLearners.Col = colvalue
@@ -107,7 +107,7 @@ Friend Class frmLearnerInfo12
                 Dim validValue As Boolean
                 Dim rowvalue As Integer
                 Dim colvalue As Integer
-                rowvalue = 49
+                rowvalue = 47
                 For colvalue = 3 To 10
                     Me.gridLearners.Row = rowvalue
                     Me.gridLearners.Col = colvalue
@@ -222,9 +222,9 @@ Friend Class frmLearnerInfo12
 
         g_year = gYear - AggeYear
 
-        ' All female rows for this school, province and year are deleted before the inserts, so
-        ' cells left blank or zero end up with no row rather than keeping their old value.
-        DataAccess.ExecuteNonResultQuery("Delete * from tbl_LearnerAges where NatEMis = " & CInt(gEmisnumber) & " and gendercd = 2" & " and ProvinceCD = " & gProvCD & " and datayear = " & gYear)
+        ' All female rows for this school, province, year and capture are deleted before the
+        ' inserts, so cells left blank or zero end up with no row rather than keeping their old value.
+        DataAccess.ExecuteNonResultQuery("Delete * from tbl_LearnerAges where NatEMis = " & CInt(gEmisnumber) & " and gendercd = 2" & " and ProvinceCD = " & gProvCD & " and datayear = " & gYear & " and captureCD = " & gcaptureID)
 
         ' Grid rows 3 to 44 are one age each, from 15 to 56, so age is row + 12 (the load below
         ' reverses this with age - 12). Year of birth is gYear minus the age: with gYear 2012, row

@@ -137,14 +137,13 @@ Partial Public Class frmSatellite
         End If
         If txtHours.Text <> "" Then
             If IsNumeric(txtHours.Text) Then
-                ' CInt rounds before comparing, so "24.4" passes as 24 and "24.6" fails as 25. The
-                ' text saved is the unrounded entry.
-                If CInt(txtHours.Text) > 24 Then
+                ' The entry is compared as typed and saved, so "24.4" is refused.
+                If CDbl(txtHours.Text) > 24 Then
                     MsgBox("The number of hours can not exceed 24.", MsgBoxStyle.Information)
                     Me.Cursor = Cursors.Arrow
                     Exit Sub
                 End If
-                If CInt(txtHours.Text) < 0 Then
+                If CDbl(txtHours.Text) < 0 Then
                     MsgBox("The number of hours can not be negative.", MsgBoxStyle.Information)
                     Me.Cursor = Cursors.Arrow
                     Exit Sub
@@ -158,12 +157,12 @@ Partial Public Class frmSatellite
         If txtMinutes.Text <> "" Then
             If IsNumeric(txtMinutes.Text) Then
                 ' Exactly 60 minutes is accepted; only values above 60 are refused.
-                If CInt(txtMinutes.Text) > 60 Then
+                If CDbl(txtMinutes.Text) > 60 Then
                     MsgBox("The number of minutes can not exceed 60.", MsgBoxStyle.Information)
                     Me.Cursor = Cursors.Arrow
                     Exit Sub
                 End If
-                If CInt(txtMinutes.Text) < 0 Then
+                If CDbl(txtMinutes.Text) < 0 Then
                     MsgBox("The number of minutes can not be negative.", MsgBoxStyle.Information)
                     Me.Cursor = Cursors.Arrow
                     Exit Sub
@@ -211,11 +210,15 @@ Partial Public Class frmSatellite
             Exit Sub
         End If
 
-        saveSatellite()
+        ' A save that failed has shown why and leaves the form as it is.
+        If Not saveSatellite() Then
+            Me.Cursor = Cursors.Arrow
+            Exit Sub
+        End If
         ' This must run after saveSatellite, which still needs satName to locate the row to
         ' update.
         satName = "" ' Reset the saved Satellite Name to nothing.
-        ' The log entry is written after saveSatellite returns, whether or not a row was written.
+        ' The log entry is written only after saveSatellite has written the row.
         SaveLogData(g_user, g_usercode, "tbl_Satellite", gEmisnumber, Now)
 
         cmdSave.BackColor = Control.DefaultBackColor
@@ -237,7 +240,7 @@ Partial Public Class frmSatellite
     Private Function QuoteSqlText(ByVal value As String) As String
         Return Replace(value, "'", "''")
     End Function
-    Private Sub saveSatellite()
+    Private Function saveSatellite() As Boolean
         Dim satcomp As Integer
         Dim inter As Integer
         Dim nine As Integer
@@ -419,9 +422,9 @@ Partial Public Class frmSatellite
                 cmdSave.Enabled = False
 
             Catch ex As Exception
-                ' The caller does not learn of the failure: cmdSave_Click still logs, reloads the
-                ' list and restores the cursor.
-                Exit Sub
+                ' A second satellite of the same name is refused by the table's key.
+                MsgBox("The Satellite you are trying to save already exists.", MsgBoxStyle.Critical)
+                Return False
             End Try
 
         Else
@@ -474,15 +477,15 @@ Partial Public Class frmSatellite
 
             Catch ex As Exception
                 MsgBox("The Satellite you are trying to save already exists.", MsgBoxStyle.Critical)
-                Exit Sub
+                Return False
             End Try
 
         End If
 
         cmdSave.BackColor = Control.DefaultBackColor
         Me.Cursor = Cursors.Arrow
-
-    End Sub
+        Return True
+    End Function
     Private Sub frmSatellite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' These forms are disabled and frmGeneralInfo2 hidden while this form is open.
@@ -531,7 +534,7 @@ Partial Public Class frmSatellite
 
             For Each r As DataRow In rs.Rows
                 ' A row with an empty name stays blank but still uses up its number.
-                If CStr(r("Satellite_Name")) <> "" Then
+                If r("Satellite_Name").ToString <> "" Then
                     satelliteList.Rows(rowIndex).Cells(1).Value = r("Satellite_Name").ToString
                     satelliteList.Rows(rowIndex).Cells(0).Value = row - 1
                 End If

@@ -55,15 +55,13 @@ Partial Public Class frmSatellite
         ' sets it, and loading, clearing or saving resets it.
         If cmdSave.BackColor = Color.Yellow Then
             ' Answering No to "switch without saving?" means the user wants to keep the edits. So
-            ' the pending record is saved, the list is reloaded and the change is logged before
-            ' the new selection is loaded.
+            ' the pending record goes through Save, which checks it, saves it, logs the change and
+            ' reloads the list before the new selection is loaded. A check or save that fails
+            ' leaves the Save button yellow and the edit on the form.
             If MsgBox("You have NOT saved your data. Are you sure you want to switch without saving?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.No Then
-                saveSatellite()
-                getSatelliteList()
+                cmdSave_Click(cmdSave, EventArgs.Empty)
+                If cmdSave.BackColor = Color.Yellow Then Exit Sub
                 cmdSave.Enabled = False
-                ' Only the save made from this prompt is logged here, with the user, the table
-                ' name, the EMIS number and the current time.
-                SaveLogData(g_user, g_usercode, "tbl_Satellite", gEmisnumber, Now)
             Else
                 cmdSave.Enabled = False
             End If
@@ -598,6 +596,7 @@ Partial Public Class frmSatellite
                 txtMinutes.Enabled = False
                 txtMinutes.Text = ""
             Else
+                txtMinutes.Enabled = True
             End If
         End If
     End Sub

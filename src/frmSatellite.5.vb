@@ -192,9 +192,9 @@ Partial Public Class frmSatellite
                 Me.Close()
                 Exit Sub
             Else
-                saveSatellite()
-                ' Each save made while leaving is logged with the user and the current time.
-                SaveLogData(g_user, g_usercode, "tbl_Satellite", gEmisnumber, Now)
+                ' Save checks, saves and logs; a check or save that fails keeps the form open.
+                cmdSave_Click(cmdSave, EventArgs.Empty)
+                If cmdSave.BackColor = System.Drawing.Color.Yellow Then Exit Sub
                 frmGeneralInfo2.Enabled = True
                 frmSelectSchool.Show()
                 setStatus()
@@ -217,8 +217,8 @@ Partial Public Class frmSatellite
 
             ' No means "do not leave without saving", so the changes are saved before returning.
             If retValExit = MsgBoxResult.No Then
-                saveSatellite()
-                SaveLogData(g_user, g_usercode, "tbl_Satellite", gEmisnumber, Now)
+                cmdSave_Click(cmdSave, EventArgs.Empty)
+                If cmdSave.BackColor = System.Drawing.Color.Yellow Then Exit Sub
                 frmGeneralInfo2.Show()
                 setStatus()
                 Me.Close()

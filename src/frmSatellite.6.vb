@@ -324,7 +324,7 @@ Partial Public Class frmSatellite
             ' queued output is not sent.
             oP.EndDoc()
         Catch ex As Exception
-
+            MsgBox("The page could not be printed. " & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class

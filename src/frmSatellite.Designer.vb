@@ -109,7 +109,7 @@ Partial Class frmSatellite
         '
         Me.txtLatitude.Enabled = False
         Me.txtLatitude.Location = New System.Drawing.Point(428, 652)
-        Me.txtLatitude.MaxLength = 10
+        Me.txtLatitude.MaxLength = 11
         Me.txtLatitude.Name = "txtLatitude"
         Me.txtLatitude.Size = New System.Drawing.Size(147, 20)
         Me.txtLatitude.TabIndex = 34

@@ -92,6 +92,7 @@ Friend Class frmSelectDatabase
             dbPath = browse.FileName
 
         End If
+        browse.Dispose()
 
     End Sub
 
@@ -227,6 +228,7 @@ Friend Class frmSelectDatabase
             dbPath = browse.FileName
 
         End If
+        browse.Dispose()
 
 
     End Sub
@@ -265,9 +267,9 @@ Friend Class frmSelectDatabase
 
     End Sub
     Private Function isValidFile() As Boolean
-        ' A path passes only if the file exists and its last three characters are "mdb", as in
+        ' A path passes only if the file exists and it ends in "mdb", in any case, as in
         ' "C:\data\survey.mdb".
-        If File.Exists(txtPath.Text) And txtPath.Text.Substring(txtPath.Text.Trim.Length - 3, 3) = "mdb" Then
+        If File.Exists(txtPath.Text) AndAlso txtPath.Text.Trim.EndsWith("mdb", StringComparison.OrdinalIgnoreCase) Then
             Return True
         Else
             MessageBox.Show("You have selected an Invalid file. " & vbCrLf & "Please select the correct database file.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -73,9 +73,10 @@ Friend Class frmSelectSchool
         If String.IsNullOrEmpty(vEMIS) Then Exit Sub
 
         Dim emis As Integer
-        ' Both tests are evaluated. Any 9-digit number fits in Integer, since the largest is
-        ' 999,999,999 and Integer goes up to 2,147,483,647.
-        If length <> 9 Or Integer.TryParse(vEMIS, emis) = False Then
+        ' Both tests are evaluated. Digits alone are taken, with no sign or spaces. Any 9-digit
+        ' number fits in Integer, since the largest is 999,999,999 and Integer goes up to
+        ' 2,147,483,647.
+        If length <> 9 Or Integer.TryParse(vEMIS, Globalization.NumberStyles.None, Nothing, emis) = False Then
             MsgBox("The EMIS number you entered is incorrect. A National EMIS number containing 9 digits should be used.")
             Exit Sub
         Else
@@ -249,7 +250,7 @@ Friend Class frmSelectSchool
             Next r
 
         Catch ex As Exception
-
+            MsgBox("The list of centres could not be loaded. " & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -33,7 +33,7 @@ Module modCentralRoutines
     '// Function for logging in DataLogTable
     Public Sub SaveLogData(ByRef vuser As String, ByRef vuserId As Integer, ByRef vtable As String, ByRef vemis As Double, ByRef vdate As Date)
         Try
-            DataAccess.ExecuteNonResultQuery("Insert into DataLogTable(DataYear,UserName,USercode,DataTable,Natemis,EntryDate)VALUES('" & gYear & "','" & Replace(vuser, "'", "''") & "'," & vuserId & ",'" & Replace(vtable, "'", "''") & "'," & vemis & ",#" & vdate & "#)")
+            DataAccess.ExecuteNonResultQuery("Insert into DataLogTable(DataYear,UserName,USercode,DataTable,Natemis,EntryDate)VALUES('" & gYear & "','" & Replace(vuser, "'", "''") & "'," & vuserId & ",'" & Replace(vtable, "'", "''") & "'," & vemis & ",#" & vdate.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#)")
         Catch ex As Exception
         End Try
     End Sub

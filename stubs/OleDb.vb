@@ -2,7 +2,8 @@
 ' not exist here: a small replacement for the Jet engine that hands each statement on to SQLite
 ' through Mono.Data.Sqlite. The connection string's Data Source names a SQLite file (the program
 ' keeps its .mdb name). The Access SQL the program sends is turned into SQLite's: "DELETE * FROM"
-' loses its "*" and #date# literals become quoted ISO dates.
+' loses its "*" and #date# literals, which Jet reads month first whatever the machine's locale,
+' become quoted ISO dates.
 Imports Mono.Data.Sqlite
 Imports System.Text.RegularExpressions
 
@@ -146,7 +147,7 @@ Namespace Global.System.Data.OleDb
             sql = Regex.Replace(sql, "^\s*DELETE\s+\*\s+FROM\b", "DELETE FROM", RegexOptions.IgnoreCase)
             Dim parts As String() = Regex.Split(sql, "('(?:[^']|'')*')")
             For i As Integer = 0 To parts.Length - 1 Step 2
-                parts(i) = Regex.Replace(parts(i), "#([^#]+)#", Function(m) "'" & Date.Parse(m.Groups(1).Value).ToString("yyyy-MM-dd HH:mm:ss") & "'")
+                parts(i) = Regex.Replace(parts(i), "#([^#]+)#", Function(m) "'" & Date.Parse(m.Groups(1).Value, Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'")
             Next
             Return String.Join("", parts)
         End Function

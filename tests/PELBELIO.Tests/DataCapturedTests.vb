@@ -90,12 +90,20 @@ Public Class DataCapturedTests
     End Sub
 
     <Fact>
-    Public Sub CancellingTheFolderWritesNothing()
+    Public Sub AFailedSaveOrCancellingTheFolderWritesNothing()
         Ui.Run(Sub()
                    Dim captured As frmDataCaptured = OpenDataCaptured()
                    Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
                    IO.Directory.CreateDirectory(folder)
                    captured.FolderBrowserDialog1.SelectedPath = folder
+                   ' A folder where Centres.xls cannot be written.
+                   IO.Directory.CreateDirectory(IO.Path.Combine(folder, "Centres.xls"))
+                   Using boxes As New Dialogs(DialogResult.OK)
+                       captured.cmdExport.PerformClick()
+                       Assert.StartsWith("The file could not be saved.", boxes.Shown.Last())
+                   End Using
+                   Assert.Null(Showing(Of Exporting)())
+                   Assert.Equal(Cursors.Arrow, captured.Cursor)
                    Using boxes As New Dialogs(DialogResult.Cancel)
                        captured.cmdExport.PerformClick()
                    End Using
@@ -127,6 +135,22 @@ Public Class DataCapturedTests
                    Assert.Equal({"Alexandra Centre", "Benoni Centre"}, Column(captured.centreList, 2))
                    Assert.Equal("2", captured.txtGeneral.Text)
                    Assert.Equal(1, Query("SELECT * FROM DataLogTable WHERE DataTable = 'Delete records' AND Natemis = 700000002 AND UserName = 'admin'").Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeEmisAsksForACentreWhenTheListIsEmpty()
+        Ui.Run(Sub()
+                   NewDatabase()
+                   Dim list As frmSelectSchool = Global.PELBELIO.My.MyProject.Forms.frmSelectSchool
+                   list.Show()
+                   list.cmdVerification.PerformClick()
+                   Dim captured As frmDataCaptured = Showing(Of frmDataCaptured)()
+                   Using boxes As New Dialogs()
+                       captured.cmdChangeEMIS.PerformClick()
+                       Assert.Equal({"Please select a centre to change."}, boxes.Shown)
+                   End Using
+                   Assert.Null(Showing(Of frmEmisNumber)())
                End Sub)
     End Sub
 

@@ -39,6 +39,8 @@ Public Class GeneralInformationTests
     Public Sub SavesACentreAndLoadsItAgain()
         Ui.Run(Sub()
                    NewDatabase()
+                   ' A machine that writes dates day first.
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
                    Dim page As frmGeneralInfo2 = OpenPage(700000009)
                    FillIn(page)
                    Assert.Equal(Color.Yellow, page.cmdSave.BackColor)
@@ -49,7 +51,7 @@ Public Class GeneralInformationTests
                    Assert.Equal(7L, row("ProvinceCD"))
                    Assert.Equal("8.30", row("NOHPerDay"))
                    Assert.Equal(CStr(gYear), row("Updated"))
-                   Assert.Equal(1, Query("SELECT * FROM DataLogTable WHERE DataTable = 'tbl_General_Information' AND Natemis = 700000009 AND UserName = 'admin'").Rows.Count)
+                   Assert.Equal(1, Query("SELECT * FROM DataLogTable WHERE DataTable = 'tbl_General_Information' AND Natemis = 700000009 AND UserName = 'admin' AND date(EntryDate) = ?", Today.ToString("yyyy-MM-dd")).Rows.Count)
 
                    page.CentreName.Text = "Tembisa Adult Centre"
                    Save(page)
@@ -71,6 +73,18 @@ Public Class GeneralInformationTests
         Ui.Run(Sub()
                    NewDatabase()
                    Dim page As frmGeneralInfo2 = OpenPage(700000009)
+                   ' No to leaving unsaved saves first, with the checks of Save.
+                   FillIn(page)
+                   page.CenterTelNumber.Text = "1119201234"
+                   Using boxes As New Dialogs(DialogResult.No)
+                       page.cmdNext.PerformClick()
+                       Assert.Equal({"You have NOT saved your data. Are you sure you want to exit without saving?", "You have entered an invalid Centre Telephone Number."}, boxes.Shown)
+                   End Using
+                   Assert.True(page.Visible)
+                   Assert.Equal(0, Saved().Rows.Count)
+                   page.Dispose()
+
+                   page = OpenPage(700000009)
                    page.CentreName.Text = "Tembisa Centre"
                    Using boxes As New Dialogs(DialogResult.No)
                        page.cmdMenu.PerformClick()

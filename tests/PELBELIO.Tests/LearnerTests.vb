@@ -54,6 +54,9 @@ Public Class LearnerTests
                End Sub)
     End Sub
 
+    Private Const Unsaved As String = "You have NOT saved your data. Are you sure you want to exit without saving?"
+    Private Const Unbalanced As String = "Your totals do not balance the control table. Are you sure you want to continue?"
+
     Private Shared Sub Enrolment(ByVal gender As Integer, ByVal level As Integer, ByVal learners As Integer)
         Query("INSERT INTO tbl_LearnerEnrolment (NatEMIS, ProvinceCD, CaptureCD, LevelCD, GenderCD, CellValue, DataYear) VALUES (700000009, 7, 1, ?, ?, ?, ?)", level, gender, learners, gYear)
     End Sub
@@ -69,6 +72,10 @@ Public Class LearnerTests
                    Assert.Equal({"=>" & (gYear - 15), CStr(gYear - 16), CStr(gYear - 55), "<=" & (gYear - 56)}, {Cell(grid, 3, 1), Cell(grid, 4, 1), Cell(grid, 43, 1), Cell(grid, 44, 1)})
                    Assert.Equal("5", Cell(grid, 46, 3))
                    Enter(grid, 3, 3, "2")
+                   Using boxes As New Dialogs(DialogResult.No, DialogResult.No)
+                       page.cmdPrevious.PerformClick()
+                       Assert.Equal({Unsaved, Unbalanced}, boxes.Shown)
+                   End Using
                    Enter(grid, 44, 3, "3")
                    Assert.Equal({"5", "0"}, {Cell(grid, 45, 3), Cell(grid, 47, 3)})
                    Using boxes As New Dialogs()
@@ -97,15 +104,20 @@ Public Class LearnerTests
                    Assert.Equal({"=>" & (gYear - 15), "<=" & (gYear - 56)}, {Cell(page.gridLearners, 3, 1), Cell(page.gridLearners, 44, 1)})
                    Enter(page.gridLearners, 10, 6, "4")
                    Assert.Equal("2", Cell(page.gridLearners, 47, 6))
-                   Using boxes As New Dialogs(DialogResult.No)
+                   Using boxes As New Dialogs(DialogResult.No, DialogResult.No, DialogResult.No)
                        page.cmdSave.PerformClick()
-                       Assert.Equal({"Your totals do not balance the control table. Are you sure you want to continue?"}, boxes.Shown)
+                       page.cmdMenu.PerformClick()
+                       Assert.Equal({Unbalanced, Unsaved, Unbalanced}, boxes.Shown)
                    End Using
+                   Assert.True(page.Visible)
                    Assert.Equal(0, Query("SELECT * FROM tbl_LearnerAges").Rows.Count)
+                   ' Another capture's figures for the centre are not this page's to replace.
+                   Query("INSERT INTO tbl_LearnerAges (NatEMIS, ProvinceCD, CaptureCD, LevelCD, GenderCD, AgeinYears, CellValue, DataYear) VALUES (700000009, 7, 2, 1, 2, 30, 9, ?)", gYear)
                    Using boxes As New Dialogs(DialogResult.Yes)
                        page.cmdSave.PerformClick()
                    End Using
-                   Assert.Equal({4L, 2L, 22L, 4L}, Query("SELECT LevelCD, GenderCD, AgeinYears, CellValue FROM tbl_LearnerAges").Rows(0).ItemArray)
+                   Assert.Equal({4L, 2L, 22L, 4L}, Query("SELECT LevelCD, GenderCD, AgeinYears, CellValue FROM tbl_LearnerAges WHERE CaptureCD = 1").Rows(0).ItemArray)
+                   Assert.Equal(1, Query("SELECT * FROM tbl_LearnerAges WHERE CaptureCD = 2").Rows.Count)
                    Assert.Equal(1, Query("SELECT * FROM DataLogTable WHERE DataTable = 'tbl_LearnerAges - Female'").Rows.Count)
                    page.cmdMenu.PerformClick()
                    gEmisnumber = 700000009

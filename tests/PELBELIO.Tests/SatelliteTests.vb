@@ -114,6 +114,12 @@ Public Class SatelliteTests
                    page.txtPostalCode.Text = ""
                    page.txtSatelliteFax.Text = "113101234"
                    Assert.Equal({"You have entered an invalid Satellite Fax Number."}, Save(page))
+                   ' No to leaving unsaved saves first, with the checks of Save.
+                   Using boxes As New Dialogs(DialogResult.No)
+                       page.cmdMenu.PerformClick()
+                       Assert.Equal("You have entered an invalid Satellite Fax Number.", boxes.Shown.Last())
+                   End Using
+                   Assert.True(page.Visible)
                    Assert.Equal(0, Satellites().Rows.Count)
                End Sub)
     End Sub
@@ -159,7 +165,8 @@ Public Class SatelliteTests
                    FillIn(page)
                    Save(page)
                    FillIn(page)
-                   Save(page)
+                   Assert.Equal({"The Satellite you are trying to save already exists."}, Save(page))
+                   Assert.Equal(1, Query("SELECT * FROM DataLogTable").Rows.Count)
                    Assert.Equal({"Ivory Park"}, Column(page.satelliteList, 1))
                    FillIn(page, "Rabie Ridge")
                    Save(page)

@@ -37,15 +37,19 @@ Public Class StartTests
                        screen.cboProvCD.Text = "Limpopo"
                        screen.cmdStart.PerformClick()
                        screen.cboYear.SelectedIndex = 0
-                       For Each path As String In {"", database & ".missing.mdb", notDatabase}
+                       For Each path As String In {"", "ab", database & ".missing.mdb", notDatabase}
                            screen.txtPath.Text = path
                            screen.cmdStart.PerformClick()
                        Next
-                       Assert.Equal({"Please select a province.", "Please select a year.", "Please select a database file.",
-                                     "You have selected an Invalid file. " & vbCrLf & "Please select the correct database file.",
-                                     "You have selected an Invalid file. " & vbCrLf & "Please select the correct database file."}, boxes.Shown)
+                       Assert.Equal({"Please select a province.", "Please select a year.", "Please select a database file."}.Concat(
+                                     Enumerable.Repeat("You have selected an Invalid file. " & vbCrLf & "Please select the correct database file.", 3)), boxes.Shown)
                    End Using
                    Assert.Null(Showing(Of frmPasswordExisting)())
+                   ' The database's extension may be written in capitals.
+                   screen.txtPath.Text = IO.Path.ChangeExtension(database, ".MDB")
+                   IO.File.Copy(database, screen.txtPath.Text)
+                   screen.cmdStart.PerformClick()
+                   Assert.NotNull(Showing(Of frmPasswordExisting)())
                End Sub)
     End Sub
 
