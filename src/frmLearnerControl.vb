@@ -363,6 +363,7 @@ Partial Friend Class frmLearnerControl
 
         gridlearners.DrawToBitmap(bm, New Rectangle(0, 0, gridlearners.Width, gridlearners.Height))
         e.Graphics.DrawImage(bm, 15, 15)
+        bm.Dispose()
 
     End Sub
 
