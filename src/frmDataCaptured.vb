@@ -406,7 +406,7 @@ Partial Friend Class frmDataCaptured
     End Sub
 
 
-    Private Sub DataGridView1_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles centreList.CellContentClick
+    Private Sub centreList_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles centreList.CellContentClick
         ' Here cEMIS gets the row number from column 0. cmdDelete_Click only tests it against zero
         ' and then reloads it from column 1.
         cEMIS = centreList.Rows(centreList.CurrentRow.Index).Cells(0).Value

@@ -268,7 +268,7 @@ Partial Friend Class frmLearnerControl
     Private Sub gridlearners_KeyDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxFPSpread._DSpreadEvents_KeyDownEvent) Handles gridlearners.KeyDownEvent
 
     End Sub
-    Private Sub gridlearners_Click(ByVal eventSender As System.Object, ByVal eventArgs As AxFPSpread._DSpreadEvents_RightClickEvent) Handles gridlearners.RightClick
+    Private Sub gridlearners_RightClick(ByVal eventSender As System.Object, ByVal eventArgs As AxFPSpread._DSpreadEvents_RightClickEvent) Handles gridlearners.RightClick
         MsgBox("Clicked")
     End Sub
     Private Sub Form_Load()

@@ -15,7 +15,7 @@ Partial Public Class frmSatellite
     ''' Any edit to txtEducationalDistrict turns the save button yellow to flag unsaved changes.
     ''' Nothing in this file restores the colour, so the highlight stays after later edits.
     ''' </summary>
-    Private Sub TextBox11_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEducationalDistrict.TextChanged
+    Private Sub txtEducationalDistrict_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEducationalDistrict.TextChanged
         Me.cmdSave.BackColor = color.yellow
     End Sub
 

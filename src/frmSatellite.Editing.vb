@@ -338,7 +338,7 @@ Partial Public Class frmSatellite
         cmdSave.BackColor = DefaultBackColor
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNew_Satellite.Click
+    Private Sub cmdNew_Satellite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNew_Satellite.Click
         ' An empty satName marks the form as holding a new, unsaved satellite. It also makes the
         ' Update button refuse to act.
         satName = ""

@@ -122,7 +122,7 @@ Friend Class frmSelectSchool
         End If
     End Sub
 
-    Private Sub cmdprevious_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReturn.Click
+    Private Sub cmdReturn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReturn.Click
         setStatus()
         frmPasswordExisting.Show()
         Me.Close()
@@ -328,7 +328,7 @@ Friend Class frmSelectSchool
         End If
     End Sub
 
-    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSatellites.Click
+    Private Sub cmdSatellites_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSatellites.Click
         If gEmisnumber = 0 Then
             MsgBox("Please select a centre to continue.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
         Else
