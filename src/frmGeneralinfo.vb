@@ -347,59 +347,59 @@ Friend Class frmGeneralInfo
                 ' or 0 on the first record, and its quantity is written to that cell.
                 Select Case row.Item("staffcategoryCD")
                     Case 1 'permanent staff
-                        If row.Item("genderCd") = 1 Then lcol = 5
-                        If row.Item("genderCd") = 2 Then lcol = 6
+                        If row.Item("genderCd") = 1 Then lrow = 5
+                        If row.Item("genderCd") = 2 Then lrow = 6
                     Case 2 'management staff
-                        If row.Item("genderCd") = 1 Then lcol = 7
-                        If row.Item("genderCd") = 2 Then lcol = 8
+                        If row.Item("genderCd") = 1 Then lrow = 7
+                        If row.Item("genderCd") = 2 Then lrow = 8
                     Case 3 'support staff
-                        If row.Item("genderCd") = 1 Then lcol = 9
-                        If row.Item("genderCd") = 2 Then lcol = 10
+                        If row.Item("genderCd") = 1 Then lrow = 9
+                        If row.Item("genderCd") = 2 Then lrow = 10
                     Case 4 'other staff
-                        lcol = 14
+                        lrow = 14
                 End Select
 
                 Select Case row.Item("remunerationCD")
                     Case 1 'permanent staff
                         Select Case row.Item("DurationCD")
                             Case 1 'govt
-                                If row.Item("appointmentnaturecd") = 1 Then lrow = 4
-                                If row.Item("appointmentnaturecd") = 2 Then lrow = 5
+                                If row.Item("appointmentnaturecd") = 1 Then lcol = 4
+                                If row.Item("appointmentnaturecd") = 2 Then lcol = 5
                             Case 2 'others:
-                                If row.Item("appointmentnaturecd") = 1 Then lrow = 6
-                                If row.Item("appointmentnaturecd") = 2 Then lrow = 7
+                                If row.Item("appointmentnaturecd") = 1 Then lcol = 6
+                                If row.Item("appointmentnaturecd") = 2 Then lcol = 7
                         End Select
                     Case 2  'acting staff
                         Select Case row.Item("DurationCD")
                             Case 1 'govt
-                                If row.Item("appointmentnaturecd") = 1 Then lrow = 8
-                                If row.Item("appointmentnaturecd") = 2 Then lrow = 9
+                                If row.Item("appointmentnaturecd") = 1 Then lcol = 8
+                                If row.Item("appointmentnaturecd") = 2 Then lcol = 9
                             Case 2 'others:
-                                If row.Item("appointmentnaturecd") = 1 Then lrow = 10
-                                If row.Item("appointmentnaturecd") = 2 Then lrow = 11
+                                If row.Item("appointmentnaturecd") = 1 Then lcol = 10
+                                If row.Item("appointmentnaturecd") = 2 Then lcol = 11
                         End Select
                     Case 0 'volunteers
-                        If row.Item("genderCd") = 1 Then lrow = 11
-                        If row.Item("genderCd") = 2 Then lrow = 12
+                        If row.Item("genderCd") = 1 Then lcol = 11
+                        If row.Item("genderCd") = 2 Then lcol = 12
                 End Select
-                gridStaff.SetText(lrow, lcol, row("quantity"))
+                gridStaff.SetText(lcol, lrow, row("quantity"))
             Else
                 Select Case row.Item("staffcategoryCD")
                     Case 1 'permanent staff
-                        If row.Item("genderCd") = 1 Then lcol = 14
-                        If row.Item("genderCd") = 2 Then lcol = 15
+                        If row.Item("genderCd") = 1 Then lrow = 14
+                        If row.Item("genderCd") = 2 Then lrow = 15
                     Case 2 'management staff
-                        If row.Item("genderCd") = 1 Then lcol = 16
-                        If row.Item("genderCd") = 2 Then lcol = 17
+                        If row.Item("genderCd") = 1 Then lrow = 16
+                        If row.Item("genderCd") = 2 Then lrow = 17
                     Case 3 'support staff
-                        If row.Item("genderCd") = 1 Then lcol = 18
-                        If row.Item("genderCd") = 2 Then lcol = 19
+                        If row.Item("genderCd") = 1 Then lrow = 18
+                        If row.Item("genderCd") = 2 Then lrow = 19
                 End Select
 
 
                 ' Zero volunteer counts are left blank rather than written as 0.
                 If row.Item("quantity").ToString <> "0" Then
-                    gridStaff.SetText(4, lcol, row.Item("quantity"))
+                    gridStaff.SetText(4, lrow, row.Item("quantity"))
 
                 End If
 
