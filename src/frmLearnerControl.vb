@@ -168,8 +168,8 @@ Partial Friend Class frmLearnerControl
     End Sub
     Private Sub saveLearnerData()
 
-        Dim vals, CaptureCD As Integer
-        Dim Value, Sql, PivotLevelCD As String
+        Dim LevelCD, GenderCD As Integer
+        Dim Value, Sql As String
         ' Saving replaces every enrolment and level row for this centre, year and capture. The
         ' deletes must run before the inserts or a second save would duplicate rows.
         ExecuteNonResultQuery("DELETE * FROM tbl_LearnerEnrolment WHERE NatEmis = " & gEmisnumber & "  and  DataYear =" & gYear & " and captureCD = " & gcaptureID)
@@ -179,12 +179,11 @@ Partial Friend Class frmLearnerControl
         For c = 2 To 9
             For r = 5 To 6
 
-                ' This local named CaptureCD holds the gender code and is written to GenderCD; the
-                ' capture itself comes from gcaptureID. Row 5 is gender 1, row 6 gender 2.
-                If r = 5 Then CaptureCD = 1
-                If r = 6 Then CaptureCD = 2
+                ' Row 5 is gender 1, row 6 gender 2.
+                If r = 5 Then GenderCD = 1
+                If r = 6 Then GenderCD = 2
                 ' Columns 2 to 9 map to level codes 1 to 8, so column 2 is level 1.
-                vals = c - 1
+                LevelCD = c - 1
 
                 gridlearners.Col = c
                 gridlearners.Row = r
@@ -193,14 +192,14 @@ Partial Friend Class frmLearnerControl
                 ' An empty count cell writes no enrolment row.
                 If Value <> "" Then
                     ExecuteNonResultQuery("INSERT INTO tbl_LearnerEnrolment(NatEMis,ProvinceCD,CaptureCD,LevelCD,GenderCD,Cellvalue,Datayear)" &
-                                          "VALUES(" & gEmisnumber & "," & gProvCD & "," & gcaptureID & "," & vals & "," & CaptureCD & "," & Val(Value) & "," & gYear & ")")
+                                          "VALUES(" & gEmisnumber & "," & gProvCD & "," & gcaptureID & "," & LevelCD & "," & GenderCD & "," & Val(Value) & "," & gYear & ")")
                 End If
             Next
 
         Next
 
         For c = 2 To 9
-            PivotLevelCD = c - 1
+            LevelCD = c - 1
             gridlearners.Col = c
             gridlearners.Row = 4
             Value = gridlearners.Value.ToString
@@ -209,7 +208,7 @@ Partial Friend Class frmLearnerControl
             ' Every level column is written, even when empty, since Val of an empty string gives
             ' 0.
             Sql = "INSERT INTO tbl_LearnerLevels(NatEMIS,ProvinceCD,CaptureCD,LevelCD,CellValue,DataYear)VALUES (" &
-            gEmisnumber & "," & gProvCD & "," & gcaptureID & "," & Val(PivotLevelCD) & "," & Val(Value) & "," & gYear & " )"
+            gEmisnumber & "," & gProvCD & "," & gcaptureID & "," & LevelCD & "," & Val(Value) & "," & gYear & " )"
 
             ExecuteNonResultQuery(Sql)
 
@@ -317,21 +316,21 @@ Partial Friend Class frmLearnerControl
 
         For Each row As DataRow In dtLearners.Rows
 
-            ' r holds the grid column and c the row here, because SetText takes the column first.
-            ' Level code 3 lands in column 4, the inverse of the c - 1 used when saving.
-            Dim r As Integer = row("levelcd") + 1
-            Dim c As Integer
+            ' SetText takes the column first. Level code 3 lands in column 4, the inverse of the
+            ' c - 1 used when saving.
+            Dim c As Integer = row("levelcd") + 1
+            Dim r As Integer
 
             ' Any gender code other than 1 is shown in row 6.
             If row("genderCd") = 1 Then
-                c = 5
+                r = 5
             Else
-                c = 6
+                r = 6
             End If
 
             ' A stored 0 is left blank on screen rather than shown.
             If row("cellvalue").ToString <> "0" Then
-                gridlearners.SetText(r, c, row("cellvalue"))
+                gridlearners.SetText(c, r, row("cellvalue"))
             End If
         Next
         Sql = "SELECT * FROM tbl_LearnerLevels Where NatEMIS = " & gEmisnumber & " and DataYear = " & gYear & " and captureCD = " & gcaptureID
@@ -340,11 +339,11 @@ Partial Friend Class frmLearnerControl
 
         For Each row As DataRow In dtLearners.Rows
 
-            Dim r As Integer = row("LevelCD") + 1
-            Dim c As Integer = 4
+            Dim c As Integer = row("LevelCD") + 1
+            Dim r As Integer = 4
 
             If row("CellValue").ToString <> "0" Then
-                gridlearners.SetText(r, c, row("CellValue"))
+                gridlearners.SetText(c, r, row("CellValue"))
             End If
         Next
 
