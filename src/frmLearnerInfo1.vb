@@ -282,34 +282,32 @@ Partial Friend Class frmLearnerInfo1
     ''' cells get no row, and loading leaves them cleared.
     ''' </summary>
     Private Sub saveLearnerInfo1()
-        Dim NDYear As Integer
-        Dim Yearofbirth As Integer
+        Dim YearOfBirth As Integer
+        Dim AgeInYears As Integer
         Dim Value As String
-        Dim DataYear As Integer = 1
-        Dim Gender As Integer
+        Dim GenderCD As Integer = 1
+        Dim LevelCD As Integer
 
-        Yearofbirth = 15
-        NDYear = (gYear) - Yearofbirth
+        AgeInYears = 15
+        YearOfBirth = gYear - AgeInYears
         DataAccess.ExecuteNonResultQuery("Delete * from tbl_LearnerAges where NatEMis = " & CInt(gEmisnumber) & " and gendercd = 1 and ProvinceCD = " & gProvCD & " and datayear = " & gYear & " and captureCD = " & gcaptureID)
         For Row As Integer = 3 To 44 Step 1
             For Column As Integer = 3 To 10 Step 1
-                Gender = Column - 2
+                LevelCD = Column - 2
                 gridLearners.Col = Column
                 gridLearners.Row = Row
                 Value = gridLearners.Value.ToString
 
                 If Value <> "0" Then
                     If Value <> "" Then
-                        ' The column order in the INSERT is not the declaration order. LevelCd
-                        ' gets Gender (column minus 2, so columns 3-10 give 1-8), GenderCD is
-                        ' always 1, YearofBirth gets NDYear and AgeinYears gets Yearofbirth. Row 3
-                        ' stores age 15 with birth year gYear - 15, and row 44 stores age 56.
-                        DataAccess.ExecuteNonResultQuery("Insert Into tbl_LearnerAges(NatEMis,ProvinceCD,CaptureCD,LevelCd,GenderCD,YearofBirth,AgeinYears,Cellvalue,Datayear)VALUES(" & gEmisnumber & "," & gProvCD & "," & gcaptureID & "," & Gender & "," & DataYear & "," & NDYear & "," & Yearofbirth & "," & Val(Value) & "," & gYear & ")")
+                        ' LevelCd is the column minus 2, so columns 3-10 give 1-8. Row 3 stores
+                        ' age 15 with birth year gYear - 15, and row 44 stores age 56.
+                        DataAccess.ExecuteNonResultQuery("Insert Into tbl_LearnerAges(NatEMis,ProvinceCD,CaptureCD,LevelCd,GenderCD,YearofBirth,AgeinYears,Cellvalue,Datayear)VALUES(" & gEmisnumber & "," & gProvCD & "," & gcaptureID & "," & LevelCD & "," & GenderCD & "," & YearOfBirth & "," & AgeInYears & "," & Val(Value) & "," & gYear & ")")
                     End If
                 End If
             Next Column
-            NDYear = NDYear - 1
-            Yearofbirth = Yearofbirth + 1
+            YearOfBirth = YearOfBirth - 1
+            AgeInYears = AgeInYears + 1
         Next Row
 
     End Sub
@@ -346,11 +344,11 @@ Partial Friend Class frmLearnerInfo1
 
     Private Sub EnumerateYear()
         Dim recordHolder As String = ""
-        Dim strch As Integer = 0
+        Dim age As Integer = 0
 
         For Row As Integer = 3 To 44 Step 1
             recordHolder = ""
-            strch = 0
+            age = 0
             gridLearners.Row = Row
             gridLearners.Col = 12
             recordHolder = gridLearners.Value.ToString
@@ -359,13 +357,13 @@ Partial Friend Class frmLearnerInfo1
             ' otherwise. Text of 4 or more characters uses only its two characters at zero-based
             ' positions 2-3 as the age. Column 1 then gets gYear minus that age.
             If (recordHolder.Length < 4) Then
-                strch = CInt(recordHolder)
+                age = CInt(recordHolder)
             Else
-                strch = CInt(recordHolder.Substring(2, 2))
+                age = CInt(recordHolder.Substring(2, 2))
             End If
 
-            recordHolder = CStr(gYear - strch)
-            gridLearners.SetText(1, Row, recordHolder.ToString())
+            recordHolder = CStr(gYear - age)
+            gridLearners.SetText(1, Row, recordHolder)
         Next Row
 
         ' Column 1 is rebuilt from column 12 on every call, so calling this again does not add a
@@ -384,8 +382,8 @@ Partial Friend Class frmLearnerInfo1
 
     Private Sub getLearnerInfo1()
         Dim AllValues As DataTable
-        Dim rowCount As DataRow
-        Dim colCnt As DataRow
+        Dim ageRow As DataRow
+        Dim enrolmentRow As DataRow
         Dim cRow As Integer
         Dim cCol As Integer
 
@@ -394,26 +392,26 @@ Partial Friend Class frmLearnerInfo1
         gridLearners.ClearRange(3, 3, 11, 47, True)
 
         AllValues = DataAccess.ExecuteSQL("Select * from tbl_LearnerAges where NatEMIS = " & gEmisnumber & " and gendercd = 1 and  captureCD = " & gcaptureID & " and datayear = " & gYear)
-        For Each rowCount In AllValues.Rows
+        For Each ageRow In AllValues.Rows
             ' SetText takes the column first, so LevelCd chooses the column and AgeinYears the
             ' row. LevelCd 1 and age 15 land in column 3, row 3, which is the same cell
             ' saveLearnerInfo1 reads them back from.
-            cRow = CInt(rowCount("LevelCd")) + 2
-            cCol = CInt(rowCount("AgeinYears")) - 12
+            cCol = CInt(ageRow("LevelCd")) + 2
+            cRow = CInt(ageRow("AgeinYears")) - 12
             'Grid 1 (One)
-            gridLearners.SetText(cRow, cCol, rowCount("Cellvalue"))
-        Next rowCount
+            gridLearners.SetText(cCol, cRow, ageRow("Cellvalue"))
+        Next ageRow
 
         AllValues = DataAccess.ExecuteSQL("SELECT * FROM tbl_LearnerEnrolment " & _
                                           "WHERE NatEMIS = " & gEmisnumber & " and datayear = " & gYear & " and captureCD = " & gcaptureID & " and gendercd = 1")
 
-        For Each colCnt In AllValues.Rows
+        For Each enrolmentRow In AllValues.Rows
             ' Enrolment counts from the control table go into row 46, in the column for their
             ' level.
-            cRow = CInt(colCnt("LevelCd")) + 2
-            cCol = 46
-            gridLearners.SetText(cRow, cCol, colCnt("Cellvalue"))
-        Next colCnt
+            cCol = CInt(enrolmentRow("LevelCd")) + 2
+            cRow = 46
+            gridLearners.SetText(cCol, cRow, enrolmentRow("Cellvalue"))
+        Next enrolmentRow
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
@@ -448,9 +446,9 @@ Partial Friend Class frmLearnerInfo1
     Private Sub PrintDocument1_PrintPage_1(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' The bitmap is sized to the grid control, so only the area the control draws is printed,
         ' offset 15 units from the top-left of the page.
-        Dim LA As New Bitmap(CInt(gridLearners.Width), CInt(gridLearners.Height))
-        gridLearners.DrawToBitmap(LA, New Rectangle(0, 0, gridLearners.Width, gridLearners.Height))
-        e.Graphics.DrawImage(LA, 15, 15)
+        Dim bm As New Bitmap(gridLearners.Width, gridLearners.Height)
+        gridLearners.DrawToBitmap(bm, New Rectangle(0, 0, gridLearners.Width, gridLearners.Height))
+        e.Graphics.DrawImage(bm, 15, 15)
     End Sub
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -43,7 +43,6 @@ Friend Class frmLearnerInfo12
     End Sub
 
     Private Sub cmdMenu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdMenu.Click
-        Dim newcolor As System.Drawing.Color
         If Me.cmdSave.BackColor = System.Drawing.Color.Yellow Then
             If MsgBox("You have NOT saved your data. Are you sure you want to exit without saving?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.No Then
                 Dim TotalValue As Integer
@@ -67,10 +66,10 @@ Friend Class frmLearnerInfo12
                     End If
                 Next
                 If validValue = True Then
-                    saveLearnerInfo1()
+                    saveLearnerInfo12()
                 Else
                     If MsgBox("Your totals do not balance the control table. Are you sure you want to continue?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.Yes Then
-                        saveLearnerInfo1()
+                        saveLearnerInfo12()
                     Else : Exit Sub
                     End If
 
@@ -100,7 +99,6 @@ Friend Class frmLearnerInfo12
     End Sub
 
     Private Sub cmdPrevious_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPrevious.Click
-        Dim newcolor As System.Drawing.Color
         If Me.cmdSave.BackColor = System.Drawing.Color.Yellow Then
             If MsgBox("You have NOT saved your data. Are you sure you want to exit without saving?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.No Then
                 Dim TotalValue As Integer
@@ -123,10 +121,10 @@ Friend Class frmLearnerInfo12
                     End If
                 Next
                 If validValue = True Then
-                    saveLearnerInfo1()
+                    saveLearnerInfo12()
                 Else
                     If MsgBox("Your totals do not balance the control table. Are you sure you want to continue?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.Yes Then
-                        saveLearnerInfo1()
+                        saveLearnerInfo12()
                     Else : Exit Sub
                     End If
 
@@ -155,7 +153,7 @@ Friend Class frmLearnerInfo12
             ' Answering No reloads the grid from the database, so the printout shows the saved
             ' figures and drops any unsaved edits. Answering Yes prints the grid as it stands.
             If MsgBox("You have NOT saved your data. Are you sure you want to print this page without saving?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.No Then
-                getLearnerInfo1()
+                getLearnerInfo12()
                 EnumerateYear()
                 Me.Cursor = Cursors.WaitCursor
                 Me.gridLearners.PrintSheet()
@@ -196,10 +194,10 @@ Friend Class frmLearnerInfo12
             End If
         Next
         If validValue = True Then
-            saveLearnerInfo1()
+            saveLearnerInfo12()
         Else
             If MsgBox("Your totals do not balance the control table. Are you sure you want to continue?", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.Yes Then
-                saveLearnerInfo1()
+                saveLearnerInfo12()
             Else
                 Me.Cursor = Cursors.Arrow
                 Exit Sub
@@ -210,17 +208,17 @@ Friend Class frmLearnerInfo12
         Me.cmdSave.BackColor = Control.DefaultBackColor
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub saveLearnerInfo1()
+    Private Sub saveLearnerInfo12()
 
         Dim LevelCD As Integer
         Dim GenderCd As Integer = 2
-        Dim AggeYear As Integer = 15
-        Dim g_year As Integer
+        Dim AgeInYears As Integer = 15
+        Dim YearOfBirth As Integer
         Dim value As String
         Dim mCol As Integer
         Dim mRow As Integer
 
-        g_year = gYear - AggeYear
+        YearOfBirth = gYear - AgeInYears
 
         ' All female rows for this school, province, year and capture are deleted before the
         ' inserts, so cells left blank or zero end up with no row rather than keeping their old value.
@@ -239,12 +237,12 @@ Friend Class frmLearnerInfo12
                 ' Blank and "0" cells are not stored; loading fills only the cells that have rows.
                 If value <> "0" Then
                     If value <> "" Then
-                        DataAccess.ExecuteNonResultQuery("Insert Into tbl_LearnerAges(NatEMis,ProvinceCD,CaptureCD,LevelCd,GenderCD,YearofBirth,AgeinYears,Cellvalue,Datayear)VALUES(" & gEmisnumber & "," & gProvCD & "," & gcaptureID & "," & LevelCD & "," & GenderCd & "," & g_year & "," & AggeYear & "," & Val(value) & "," & gYear & ")")
+                        DataAccess.ExecuteNonResultQuery("Insert Into tbl_LearnerAges(NatEMis,ProvinceCD,CaptureCD,LevelCd,GenderCD,YearofBirth,AgeinYears,Cellvalue,Datayear)VALUES(" & gEmisnumber & "," & gProvCD & "," & gcaptureID & "," & LevelCD & "," & GenderCd & "," & YearOfBirth & "," & AgeInYears & "," & Val(value) & "," & gYear & ")")
                     End If
                 End If
             Next
-            g_year = g_year - 1
-            AggeYear = AggeYear + 1
+            YearOfBirth = YearOfBirth - 1
+            AgeInYears = AgeInYears + 1
         Next
     End Sub
 
@@ -276,22 +274,20 @@ Friend Class frmLearnerInfo12
     End Sub
     Private Sub frmLearnerInfo12_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Call getLearnerInfo1()
+        Call getLearnerInfo12()
         Call EnumerateYear()
 
     End Sub
     Private Sub EnumerateYear()
-        Dim g_year As Integer
+        Dim age As Integer
         Dim col As Integer
         Dim row As Integer
         Dim rYear As String = ""
-        g_year = 0
-        row = 3
+        age = 0
         col = 1
-        row = 3
         For row = 3 To 44
             rYear = ""
-            g_year = 0
+            age = 0
             Me.gridLearners.Row = row
             Me.gridLearners.Col = 12
             ' Column 12 holds each row's year text. When it has four or more characters, only the
@@ -299,12 +295,12 @@ Friend Class frmLearnerInfo12
             ' written to column 1.
             rYear = Me.gridLearners.Value.ToString
             If rYear.Length >= 4 Then
-                g_year = rYear.Substring(2, 2)
+                age = rYear.Substring(2, 2)
             Else
-                g_year = rYear
+                age = rYear
             End If
-            rYear = gYear - g_year
-            Me.gridLearners.SetText(col, row, rYear.ToString)
+            rYear = gYear - age
+            Me.gridLearners.SetText(col, row, rYear)
         Next
         ' The first and last rows become open-ended bands ("=>" and "<="). Column 1 is rebuilt
         ' from column 12 in the loop above first, so calling this again does not stack the
@@ -319,7 +315,7 @@ Friend Class frmLearnerInfo12
         rYear = "<=" & Me.gridLearners.Value.ToString
         Me.gridLearners.SetText(col, 44, rYear)
     End Sub
-    Private Sub getLearnerInfo1()
+    Private Sub getLearnerInfo12()
         ' Clears columns 3 to 11 and rows 3 to 47, taking in the control row, before refilling.
         ' Cells with no row in the database stay blank.
         Me.gridLearners.ClearRange(3, 3, 11, 47, True)
