@@ -13,7 +13,7 @@ Partial Public Class frmSatellite
             MsgBox("Please Insert a Satellite Name name to continue.")
             Exit Sub
         End If
-        Dim p As String
+        Dim phone As String
 
         ' Both distances are optional and only checked for being numeric. They are saved as the
         ' typed text.
@@ -78,10 +78,10 @@ Partial Public Class frmSatellite
 
         If txtSatelliteTelephone.Text <> "" Then
             If IsNumeric(Trim(txtSatelliteTelephone.Text)) Then
-                p = Trim(txtSatelliteTelephone.Text)
+                phone = Trim(txtSatelliteTelephone.Text)
                 ' isTelNumber is only reached when the trimmed text is already numeric. The value
                 ' saved is the untrimmed text.
-                If isTelNumber(p) Then
+                If isTelNumber(phone) Then
                 Else
                     Me.Cursor = Cursors.Arrow
                     MsgBox("You have entered an invalid Satellite Telephone Number.", MsgBoxStyle.Critical)
@@ -96,8 +96,8 @@ Partial Public Class frmSatellite
 
         If txtSatelliteFax.Text <> "" Then
             If IsNumeric(Trim(txtSatelliteFax.Text)) Then
-                p = Trim(txtSatelliteFax.Text)
-                If isTelNumber(p) Then
+                phone = Trim(txtSatelliteFax.Text)
+                If isTelNumber(phone) Then
                 Else
                     Me.Cursor = Cursors.Arrow
                     MsgBox("You have entered an invalid Satellite Fax Number.", MsgBoxStyle.Critical)
@@ -112,8 +112,8 @@ Partial Public Class frmSatellite
 
         If txtSatelliteManagerPhone.Text <> "" Then
             If IsNumeric(Trim(txtSatelliteManagerPhone.Text)) Then
-                p = Trim(txtSatelliteManagerPhone.Text)
-                If isTelNumber(p) Then
+                phone = Trim(txtSatelliteManagerPhone.Text)
+                If isTelNumber(phone) Then
                 Else
                     Me.Cursor = Cursors.Arrow
                     MsgBox("You have entered an invalid Satellite Manager Telephone Number.", MsgBoxStyle.Critical)
@@ -241,23 +241,16 @@ Partial Public Class frmSatellite
         Return Replace(value, "'", "''")
     End Function
     Private Function saveSatellite() As Boolean
-        Dim satcomp As Integer
-        Dim inter As Integer
-        Dim nine As Integer
-        Dim noon As Integer
-        Dim three As Integer
-        Dim prov As String
-        Dim internet As String
-        Dim inter2 As String
-        Dim inter3 As String
-        Dim inter4 As String
-        Dim comp As String
+        Dim computer As Integer
+        Dim internet As Integer
+        Dim morning As Integer
+        Dim afternoon As Integer
+        Dim evening As Integer
         Dim satProv As Integer
         satProv = 0
-        prov = cboProvince.Text
         ' The combo text must match these names exactly. Any other text, including an empty
         ' selection, stores province code 0.
-        Select Case prov
+        Select Case cboProvince.Text
             Case "Western Cape"
                 satProv = 1
             Case "Eastern Cape"
@@ -283,40 +276,35 @@ Partial Public Class frmSatellite
 
         ' These Select blocks have no Case Else, so text other than "Yes" or "No" leaves the
         ' Integer at 0, the same as "No".
-        internet = cboInternetAccess.Text
-        Select Case internet
+        Select Case cboInternetAccess.Text
             Case "Yes"
-                inter = 1
+                internet = 1
             Case "No"
-                inter = 0
+                internet = 0
         End Select
-        inter2 = cboMorning.Text
-        Select Case inter2
+        Select Case cboMorning.Text
             Case "Yes"
-                nine = 1
+                morning = 1
             Case "No"
-                nine = 0
+                morning = 0
         End Select
-        inter3 = cboAfternoon.Text
-        Select Case inter3
+        Select Case cboAfternoon.Text
             Case "Yes"
-                noon = 1
+                afternoon = 1
             Case "No"
-                noon = 0
+                afternoon = 0
         End Select
-        inter4 = cboEvening.Text
-        Select Case inter4
+        Select Case cboEvening.Text
             Case "Yes"
-                three = 1
+                evening = 1
             Case "No"
-                three = 0
+                evening = 0
         End Select
-        comp = cboComputer.Text
-        Select Case comp
+        Select Case cboComputer.Text
             Case "Yes"
-                satcomp = 1
+                computer = 1
             Case "No"
-                satcomp = 0
+                computer = 0
         End Select
 
         ''''''''''''''''''''''''''''''
@@ -324,16 +312,16 @@ Partial Public Class frmSatellite
         ''''''''''''''''''''''''''''''
 
 
-        Dim x As DataTable
+        Dim existing As DataTable
         Dim lSQLInsert As String = ""
 
         ' The row is found by NatEMIS, centre name and satName, the name captured when the form
         ' loaded, not the name now typed. This lets a renamed satellite update its existing row.
-        x = ExecuteSQL("SELECT * FROM tbl_Satellite WHERE natemis = " & CInt(gEmisnumber) & " and Centre_Name = '" & QuoteSqlText(txtCentreName.Text) & "' and Satellite_Name = '" & QuoteSqlText(satName) & "'")
+        existing = ExecuteSQL("SELECT * FROM tbl_Satellite WHERE natemis = " & CInt(gEmisnumber) & " and Centre_Name = '" & QuoteSqlText(txtCentreName.Text) & "' and Satellite_Name = '" & QuoteSqlText(satName) & "'")
 
 
         ' With no match a new row is inserted; otherwise every matching row is updated.
-        If x.Rows.Count = 0 Then
+        If existing.Rows.Count = 0 Then
 
             ' The flags are written as quoted text, such as '1', and Now() is turned into a string
             ' using the current culture's date format.
@@ -405,13 +393,13 @@ Partial Public Class frmSatellite
                                 "'" & QuoteSqlText(txtSatelliteFax.Text) & "', " & _
                                 "'" & QuoteSqlText(txtSatelliteManagerPhone.Text) & "', " & _
                                 "'" & QuoteSqlText(txtSatelliteEmail.Text) & "', " & _
-                                "'" & inter & "', " & _
-                                "'" & nine & "', " & _
-                                "'" & noon & "', " & _
-                                "'" & three & "', " & _
+                                "'" & internet & "', " & _
+                                "'" & morning & "', " & _
+                                "'" & afternoon & "', " & _
+                                "'" & evening & "', " & _
                                 "'" & QuoteSqlText(txtDays.Text) & "', " & _
                                 "'" & QuoteSqlText(txtHours.Text) & "', " & _
-                                "'" & satcomp & "', " & _
+                                "'" & computer & "', " & _
                                 "'" & QuoteSqlText(txtLongitude.Text) & "', " & _
                                 "'" & QuoteSqlText(txtLatitude.Text) & "', " & _
                                 "'" & Now() & "', " & _
@@ -456,13 +444,13 @@ Partial Public Class frmSatellite
                                                                   "Satellite_Fax = '" & QuoteSqlText(txtSatelliteFax.Text) & "', " & _
                                                                   "Manager_Telephone = '" & QuoteSqlText(txtSatelliteManagerPhone.Text) & "', " & _
                                                                   "Satellite_Email = '" & QuoteSqlText(txtSatelliteEmail.Text) & "', " & _
-                                                                  "Satellite_Internet = '" & inter & "', " & _
-                                                                  "Morning = '" & nine & "', " & _
-                                                                  "Afternoon = '" & noon & "', " & _
-                                                                  "Evening = '" & three & "', " & _
+                                                                  "Satellite_Internet = '" & internet & "', " & _
+                                                                  "Morning = '" & morning & "', " & _
+                                                                  "Afternoon = '" & afternoon & "', " & _
+                                                                  "Evening = '" & evening & "', " & _
                                                                   "Satellite_Days = '" & QuoteSqlText(txtDays.Text) & "', " & _
                                                                   "Satellite_Hours = '" & QuoteSqlText(txtHours.Text) & "', " & _
-                                                                  "Satellite_Computer = '" & satcomp & "', " & _
+                                                                  "Satellite_Computer = '" & computer & "', " & _
                                                                   "Satellite_Longitude = '" & QuoteSqlText(txtLongitude.Text) & "', " & _
                                                                   "Satellite_Latitude = '" & QuoteSqlText(txtLatitude.Text) & "', " & _
                                                                   "Satellite_Minutes = '" & QuoteSqlText(txtMinutes.Text) & "', " & _
