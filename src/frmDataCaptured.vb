@@ -128,7 +128,7 @@ Partial Friend Class frmDataCaptured
         Exporting.Show()
         Exporting.Text = "Preparing Data..."
         Dim xls As New Microsoft.Office.Interop.Excel.Application
-        Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = New Microsoft.Office.Interop.Excel.Worksheet
+        Dim sheet As Microsoft.Office.Interop.Excel.Worksheet
         Dim r As MsgBoxResult
         Dim workBook As Microsoft.Office.Interop.Excel.Workbook
         workBook = xls.Workbooks.Add()
@@ -216,7 +216,7 @@ Partial Friend Class frmDataCaptured
             Exporting.Text = "Saving Excel File..."
 
             If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                savePath = FolderBrowserDialog1.SelectedPath.ToString
+                savePath = FolderBrowserDialog1.SelectedPath
             Else
                 Exporting.Close()
                 sheet.Delete()
@@ -320,10 +320,10 @@ Partial Friend Class frmDataCaptured
         ' Column 6 is TotalStaff. Rows with an empty total are hidden, and these hidden rows are
         ' also dropped from the Excel export.
         For intRow As Integer = 0 To centreList.Rows.Count - 1
-            Dim xx As String
-            xx = centreList.Rows(intRow).Cells(6).Value.ToString()
+            Dim totalStaff As String
+            totalStaff = centreList.Rows(intRow).Cells(6).Value.ToString()
 
-            If xx = "" Then
+            If totalStaff = "" Then
                 centreList.Rows(intRow).Visible = False
             Else
                 centreList.Rows(intRow).Visible = True
@@ -383,9 +383,7 @@ Partial Friend Class frmDataCaptured
  " and  datayear = " & gYear & " ) as TotalStaff " &
  " FROM tbl_General_Information where   provincecd = " & gProvCD & "  order by tbl_General_Information.Centres_Name")
 
-        Dim number As Integer = 0
         Dim cCount As Integer = 0
-        number = schools.Rows.Count
         Dim k As Integer = 1
         For Each rowItem As DataRow In schools.Rows
             centreList.Rows.Add()
