@@ -391,8 +391,8 @@ Friend Class frmGeneralInfo2
                   SqlText(StreetNumber.Text) & "', '" & SqlText(StreetName.Text) & "', '" & SqlText(TownOrCityOrVillage.Text) & "', '" & SqlText(PostalCode2.Text) & "', '" & SqlText(POBox.Text) & "', '" & SqlText(TownOrCity.Text) & "', '" & _
                   SqlText(PostalCode.Text) & "', '" & SqlText(CenterTelNumber.Text) & "', '" & SqlText(CentreFaxNumber.Text) & "', '" & SqlText(ManTelNumber.Text) & "', '" & SqlText(Email.Text) & "', '" & SqlText(ManCellNumber.Text) & "', '" & _
                   SqlText(PrivateBag.Text) & "', '" & SqlText(PostOffice.Text) & "', '" & SqlText(Building.Text) & "', " & centreTypeCode & ", '" & SqlText(LocalMunicipality.Text) & "', '" & SqlText(TownOrCityOrVillage.Text) & "', '" & _
-                  SqlText(TownOrCity.Text) & "',  '" & SqlText(longitude.Text) & "', '" & SqlText(latitude.Text) & "', " & CInt(YesNoToInt(cboInternetAccess)) & ", " & CInt(YesNoToInt(cboMorning)) & ", " & _
-                  CInt(YesNoToInt(cboAfternoon)) & ", " & CInt(YesNoToInt(cboEvening)) & ", " & nodpw & ", '" & SqlText(nohpd) & "', " & CInt(YesNoToInt(cboComputer)) & ")"
+                  SqlText(TownOrCity.Text) & "',  '" & SqlText(longitude.Text) & "', '" & SqlText(latitude.Text) & "', " & YesNoToInt(cboInternetAccess) & ", " & YesNoToInt(cboMorning) & ", " & _
+                  YesNoToInt(cboAfternoon) & ", " & YesNoToInt(cboEvening) & ", " & nodpw & ", '" & SqlText(nohpd) & "', " & YesNoToInt(cboComputer) & ")"
             ' On failure Return False skips the colour reset below, so cmdSave stays yellow and the
             ' page still counts as unsaved.
             Try
@@ -410,9 +410,9 @@ Friend Class frmGeneralInfo2
                   "', Telephone_Number = '" & SqlText(CenterTelNumber.Text) & "', TeleFax_Number = '" & SqlText(CentreFaxNumber.Text) & "', Telephone_ManNumber = '" & SqlText(ManTelNumber.Text) & _
                   "', Email = '" & SqlText(Email.Text) & "', CellPhone = '" & SqlText(ManCellNumber.Text) & "', Postal_Bag = '" & SqlText(PrivateBag.Text) & "', post_office = '" & SqlText(PostOffice.Text) & "', physical_building = '" & SqlText(Building.Text) & _
                   "', CentreType = " & centreTypeCode & ", Municipality = '" & SqlText(LocalMunicipality.Text) & "', Physical_Town = '" & SqlText(TownOrCityOrVillage.Text) & "', Postal_City = '" & SqlText(TownOrCity.Text) & _
-                  "', Longitude = '" & SqlText(longitude.Text) & "', Latitude = '" & SqlText(latitude.Text) & "', HaveInternet = " & CInt(YesNoToInt(cboInternetAccess)) & _
-                  ", OTMorning = " & CInt(YesNoToInt(cboMorning)) & ", OTAfternoon = " & CInt(YesNoToInt(cboAfternoon)) & ", OTEvening = " & CInt(YesNoToInt(cboEvening)) & _
-                  ", NODPerWeek = " & nodpw & ", NOHPerDay = '" & SqlText(nohpd.Trim) & "', HaveComputer = " & CInt(YesNoToInt(cboComputer)) & _
+                  "', Longitude = '" & SqlText(longitude.Text) & "', Latitude = '" & SqlText(latitude.Text) & "', HaveInternet = " & YesNoToInt(cboInternetAccess) & _
+                  ", OTMorning = " & YesNoToInt(cboMorning) & ", OTAfternoon = " & YesNoToInt(cboAfternoon) & ", OTEvening = " & YesNoToInt(cboEvening) & _
+                  ", NODPerWeek = " & nodpw & ", NOHPerDay = '" & SqlText(nohpd.Trim) & "', HaveComputer = " & YesNoToInt(cboComputer) & _
                   " WHERE (Natemis = " & CInt(gEmisnumber) & ")"
 
             Try
@@ -858,297 +858,297 @@ Friend Class frmGeneralInfo2
     End Sub
 
     Private Sub printGeneralInfo()
-        Dim objGrid As Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6.Printer
-        ' Any exception raised while printing is caught, so printing stops without a message.
+        Dim objPrinter As Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6.Printer
+        ' Any exception raised while printing is caught, so printing stops with a message.
         Try
-            objGrid = New Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6.Printer()
-            objGrid.FontSize = 12
-            objGrid.FontBold = True
-            objGrid.FontName = "Times New Roman"
+            objPrinter = New Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6.Printer()
+            objPrinter.FontSize = 12
+            objPrinter.FontBold = True
+            objPrinter.FontName = "Times New Roman"
             ' Positions use the Printer's ScaleMode, which defaults to twips (1440 per inch). Rows
             ' below are spaced 500 twips apart.
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 130
-            objGrid.Print(" EMIS NUMBER: " & gEmisnumber)
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 130
+            objPrinter.Print(" EMIS NUMBER: " & gEmisnumber)
             ' Print with no arguments only moves down one line.
-            objGrid.Print()
+            objPrinter.Print()
 
-            objGrid.CurrentX = 140
-            objGrid.Print(" GENERAL INFORMATION AND CONTACT DETAILS")
-            objGrid.CurrentX = 140
-            objGrid.Print()
-            objGrid.Print()
+            objPrinter.CurrentX = 140
+            objPrinter.Print(" GENERAL INFORMATION AND CONTACT DETAILS")
+            objPrinter.CurrentX = 140
+            objPrinter.Print()
+            objPrinter.Print()
 
-            objGrid.CurrentX = 140
-            objGrid.Print(" 1.1 Center name: ")
-            objGrid.CurrentX = 2100
+            objPrinter.CurrentX = 140
+            objPrinter.Print(" 1.1 Center name: ")
+            objPrinter.CurrentX = 2100
             ' From here on, each label and value sets an absolute CurrentY. Print moves the cursor
             ' to the next line, so both coordinates are reset for every entry.
-            objGrid.CurrentY = 1530
-            objGrid.FontBold = False
-            objGrid.Print(CentreName.Text)
+            objPrinter.CurrentY = 1530
+            objPrinter.FontBold = False
+            objPrinter.Print(CentreName.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 2030
-            objGrid.Print("1.2 Province:")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 1600
-            objGrid.CurrentY = 2030
-            objGrid.Print(Province.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 2030
+            objPrinter.Print("1.2 Province:")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 1600
+            objPrinter.CurrentY = 2030
+            objPrinter.Print(Province.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 2530
-            objGrid.Print("1.3 Educational District (if applicatble): ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 4300
-            objGrid.CurrentY = 2530
-            objGrid.Print(EducationDistrict.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 2530
+            objPrinter.Print("1.3 Educational District (if applicatble): ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 4300
+            objPrinter.CurrentY = 2530
+            objPrinter.Print(EducationDistrict.Text)
 
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 141
-            objGrid.CurrentY = 3030
-            objGrid.Print("1.4 Postal Address")
-            objGrid.FontBold = False
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 141
+            objPrinter.CurrentY = 3030
+            objPrinter.Print("1.4 Postal Address")
+            objPrinter.FontBold = False
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 3370
-            objGrid.Print("1.4.1 P.O. Box: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2200
-            objGrid.CurrentY = 3370
-            objGrid.Print(POBox.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 3370
+            objPrinter.Print("1.4.1 P.O. Box: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2200
+            objPrinter.CurrentY = 3370
+            objPrinter.Print(POBox.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 3870
-            objGrid.Print("1.4.2 Private Bag: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2200
-            objGrid.CurrentY = 3890
-            objGrid.Print(PrivateBag.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 3870
+            objPrinter.Print("1.4.2 Private Bag: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2200
+            objPrinter.CurrentY = 3890
+            objPrinter.Print(PrivateBag.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 4370
-            objGrid.Print("1.4.3 Post Office: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2200
-            objGrid.CurrentY = 4370
-            objGrid.Print(PostOffice.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 4370
+            objPrinter.Print("1.4.3 Post Office: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2200
+            objPrinter.CurrentY = 4370
+            objPrinter.Print(PostOffice.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 4870
-            objGrid.Print("1.4.4 Town or City: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2500
-            objGrid.CurrentY = 4870
-            objGrid.Print(TownOrCity.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 4870
+            objPrinter.Print("1.4.4 Town or City: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2500
+            objPrinter.CurrentY = 4870
+            objPrinter.Print(TownOrCity.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 5370
-            objGrid.Print("1.4.5 Postal Code: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2500
-            objGrid.CurrentY = 5430
-            objGrid.Print(PostalCode.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 5370
+            objPrinter.Print("1.4.5 Postal Code: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2500
+            objPrinter.CurrentY = 5430
+            objPrinter.Print(PostalCode.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 141
-            objGrid.CurrentY = 5970
-            objGrid.Print("1.5 Physical Address")
-            objGrid.FontBold = False
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 141
+            objPrinter.CurrentY = 5970
+            objPrinter.Print("1.5 Physical Address")
+            objPrinter.FontBold = False
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 6370
-            objGrid.Print("1.5.1 Building: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 1800
-            objGrid.CurrentY = 6370
-            objGrid.Print(Building.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 6370
+            objPrinter.Print("1.5.1 Building: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 1800
+            objPrinter.CurrentY = 6370
+            objPrinter.Print(Building.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 6870
-            objGrid.Print("1.5.2 Street Number: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2600
-            objGrid.CurrentY = 6870
-            objGrid.Print(StreetNumber.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 6870
+            objPrinter.Print("1.5.2 Street Number: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2600
+            objPrinter.CurrentY = 6870
+            objPrinter.Print(StreetNumber.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 7370
-            objGrid.Print("1.5.3 Street Name: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2500
-            objGrid.CurrentY = 7370
-            objGrid.Print(StreetName.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 7370
+            objPrinter.Print("1.5.3 Street Name: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2500
+            objPrinter.CurrentY = 7370
+            objPrinter.Print(StreetName.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 7870
-            objGrid.Print("1.5.4 Town or City: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2590
-            objGrid.CurrentY = 7870
-            objGrid.Print(TownOrCityOrVillage.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 7870
+            objPrinter.Print("1.5.4 Town or City: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2590
+            objPrinter.CurrentY = 7870
+            objPrinter.Print(TownOrCityOrVillage.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 8370
-            objGrid.Print("1.5.5 Postal Code: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2590
-            objGrid.CurrentY = 8370
-            objGrid.Print(PostalCode2.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 8370
+            objPrinter.Print("1.5.5 Postal Code: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2590
+            objPrinter.CurrentY = 8370
+            objPrinter.Print(PostalCode2.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 8870
-            objGrid.Print("1.6 Local Municipality: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2600
-            objGrid.CurrentY = 8870
-            objGrid.Print(LocalMunicipality.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 8870
+            objPrinter.Print("1.6 Local Municipality: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2600
+            objPrinter.CurrentY = 8870
+            objPrinter.Print(LocalMunicipality.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 9370
-            objGrid.Print("1.7 Centre Telephone Number (Code and number): ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 5500
-            objGrid.CurrentY = 9370
-            objGrid.Print(CenterTelNumber.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 9370
+            objPrinter.Print("1.7 Centre Telephone Number (Code and number): ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 5500
+            objPrinter.CurrentY = 9370
+            objPrinter.Print(CenterTelNumber.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 9870
-            objGrid.Print("1.8 Centre Fax Number (Code and number): ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 5500
-            objGrid.CurrentY = 9870
-            objGrid.Print(CentreFaxNumber.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 9870
+            objPrinter.Print("1.8 Centre Fax Number (Code and number): ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 5500
+            objPrinter.CurrentY = 9870
+            objPrinter.Print(CentreFaxNumber.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 10370
-            objGrid.Print("1.9 Centre Manager's Telephone Number (Code and number): ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 7000
-            objGrid.CurrentY = 10370
-            objGrid.Print(ManTelNumber.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 10370
+            objPrinter.Print("1.9 Centre Manager's Telephone Number (Code and number): ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 7000
+            objPrinter.CurrentY = 10370
+            objPrinter.Print(ManTelNumber.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 10870
-            objGrid.Print("1.10 Centre Manager's Cell Phone Number (Code and number): ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 7000
-            objGrid.CurrentY = 10870
-            objGrid.Print(ManCellNumber.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 10870
+            objPrinter.Print("1.10 Centre Manager's Cell Phone Number (Code and number): ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 7000
+            objPrinter.CurrentY = 10870
+            objPrinter.Print(ManCellNumber.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 11370
-            objGrid.Print("1.11 Email address: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2500
-            objGrid.CurrentY = 11370
-            objGrid.Print(Email.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 11370
+            objPrinter.Print("1.11 Email address: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2500
+            objPrinter.CurrentY = 11370
+            objPrinter.Print(Email.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 11870
-            objGrid.Print("1.12 Does the Main Centre have internet access?: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 5259
-            objGrid.CurrentY = 11870
-            objGrid.Print(Me.cboInternetAccess.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 11870
+            objPrinter.Print("1.12 Does the Main Centre have internet access?: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 5259
+            objPrinter.CurrentY = 11870
+            objPrinter.Print(Me.cboInternetAccess.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 12370
-            objGrid.Print("1.13 The operating time of the Main Center: ")
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 12370
+            objPrinter.Print("1.13 The operating time of the Main Center: ")
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 141
-            objGrid.CurrentY = 12870
-            objGrid.Print("1.13.1 Morning?: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 2300
-            objGrid.CurrentY = 12870
-            objGrid.Print(cboMorning.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 141
+            objPrinter.CurrentY = 12870
+            objPrinter.Print("1.13.1 Morning?: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 2300
+            objPrinter.CurrentY = 12870
+            objPrinter.Print(cboMorning.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 3100
-            objGrid.CurrentY = 12870
-            objGrid.Print("1.13.2 Afternoon?: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 5259
-            objGrid.CurrentY = 12870
-            objGrid.Print(cboAfternoon.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 3100
+            objPrinter.CurrentY = 12870
+            objPrinter.Print("1.13.2 Afternoon?: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 5259
+            objPrinter.CurrentY = 12870
+            objPrinter.Print(cboAfternoon.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 6059
-            objGrid.CurrentY = 12870
-            objGrid.Print("1.13.3 Evening?: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 8218
-            objGrid.CurrentY = 12870
-            objGrid.Print(cboEvening.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 6059
+            objPrinter.CurrentY = 12870
+            objPrinter.Print("1.13.3 Evening?: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 8218
+            objPrinter.CurrentY = 12870
+            objPrinter.Print(cboEvening.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 13370
-            objGrid.Print("1.14.1 Number of days/nights per week that the Main Centre operates: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 8197
-            objGrid.CurrentY = 13370
-            objGrid.Print(txtDays.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 13370
+            objPrinter.Print("1.14.1 Number of days/nights per week that the Main Centre operates: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 8197
+            objPrinter.CurrentY = 13370
+            objPrinter.Print(txtDays.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 13870
-            objGrid.Print("1.14.2 Number of hours per day/night that the Main Centre operated (hr.min): ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 8325
-            objGrid.CurrentY = 13870
-            objGrid.Print(String.Format("{0}.{1}", txtHours.Text, txtMinutes.Text))
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 13870
+            objPrinter.Print("1.14.2 Number of hours per day/night that the Main Centre operated (hr.min): ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 8325
+            objPrinter.CurrentY = 13870
+            objPrinter.Print(String.Format("{0}.{1}", txtHours.Text, txtMinutes.Text))
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 14370
-            objGrid.Print("1.15 Does the Main Centre have a computer in working order for administrative use?: ")
-            objGrid.FontBold = False
-            objGrid.CurrentX = 9025
-            objGrid.CurrentY = 14370
-            objGrid.Print(cboComputer.Text)
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 14370
+            objPrinter.Print("1.15 Does the Main Centre have a computer in working order for administrative use?: ")
+            objPrinter.FontBold = False
+            objPrinter.CurrentX = 9025
+            objPrinter.CurrentY = 14370
+            objPrinter.Print(cboComputer.Text)
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 140
-            objGrid.CurrentY = 14870
-            objGrid.Print("1.16 GIS Coordinates of the Main Centre")
-            objGrid.FontBold = False
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 140
+            objPrinter.CurrentY = 14870
+            objPrinter.Print("1.16 GIS Coordinates of the Main Centre")
+            objPrinter.FontBold = False
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 250
-            objGrid.CurrentY = 15370
-            objGrid.Print(String.Format("1.16.1 GIS Longitude: {0}", longitude.Text))
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 250
+            objPrinter.CurrentY = 15370
+            objPrinter.Print(String.Format("1.16.1 GIS Longitude: {0}", longitude.Text))
 
-            objGrid.FontBold = True
-            objGrid.CurrentX = 4100
-            objGrid.CurrentY = 15370
-            objGrid.Print(String.Format("1.16.2 GIS Latitude: {0}", latitude.Text))
+            objPrinter.FontBold = True
+            objPrinter.CurrentX = 4100
+            objPrinter.CurrentY = 15370
+            objPrinter.Print(String.Format("1.16.2 GIS Latitude: {0}", latitude.Text))
 
             ' The page is sent to the printer only when EndDoc is called.
-            objGrid.EndDoc()
+            objPrinter.EndDoc()
         Catch ex As Exception
             MsgBox("The page could not be printed. " & ex.Message, MsgBoxStyle.Critical)
         End Try
