@@ -130,7 +130,7 @@ Module DataAccess
 
     'subroutine for encoding and decoding Access passwords
     Public Sub Encode_Decode_Password(ByRef password As String, ByVal UserCode As Long)
-        Dim strEncoded As Integer
+        Dim alphabetIndex As Integer
         Dim cyphervalue As Integer
 
         For index As Integer = 1 To Len(password)
@@ -138,25 +138,25 @@ Module DataAccess
             cyphervalue = Asc(Mid(password, index, 1))
             Select Case cyphervalue
                 Case 48 To 57
-                    strEncoded = cyphervalue - 48
+                    alphabetIndex = cyphervalue - 48
                 Case 63 To 90
-                    strEncoded = cyphervalue - 53
+                    alphabetIndex = cyphervalue - 53
                 Case 97 To 122
-                    strEncoded = cyphervalue - 59
+                    alphabetIndex = cyphervalue - 59
                 Case Else
-                    strEncoded = -1
+                    alphabetIndex = -1
             End Select
-            If strEncoded >= 0 Then
+            If alphabetIndex >= 0 Then
                 UserCode = (UserCode * 69 + 47) Mod 32768
-                strEncoded = strEncoded Xor (UserCode And 63)
+                alphabetIndex = alphabetIndex Xor (UserCode And 63)
 
-                Select Case strEncoded
+                Select Case alphabetIndex
                     Case 0 To 9
-                        cyphervalue = strEncoded + 48
+                        cyphervalue = alphabetIndex + 48
                     Case 10 To 37
-                        cyphervalue = strEncoded + 53
+                        cyphervalue = alphabetIndex + 53
                     Case 38 To 63
-                        cyphervalue = strEncoded + 59
+                        cyphervalue = alphabetIndex + 59
                 End Select
                 Mid(password, index, 1) = Chr(cyphervalue)
             End If

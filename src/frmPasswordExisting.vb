@@ -75,7 +75,6 @@ Friend Class frmPasswordExisting
     End Sub
 
     Private Sub frmPasswordExisting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim i As Integer = 0
         txtUser.Focus()
         txtUser.TabIndex = 0
         txtUSerPassword.TabIndex = 1

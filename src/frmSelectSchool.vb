@@ -203,7 +203,7 @@ Friend Class frmSelectSchool
     Private Sub GetSchools()
         Try
             Dim row As Integer
-            Dim currentrow As Integer = 0
+            Dim counter As Integer = 0
             Dim j As Integer
             Me.DataGridView1.Rows.Clear()
             row = 2
@@ -226,12 +226,12 @@ Friend Class frmSelectSchool
             txtCentres.Text = table.Rows.Count
 
             For Each r As DataRow In table.Rows
-                currentrow += 1
+                counter += 1
             Next r
 
             ' All rows are added before filling, so Rows(j) already exists for every j in the loop
             ' below.
-            For i As Integer = 1 To currentrow
+            For i As Integer = 1 To counter
                 Me.DataGridView1.Rows.Add()
             Next i
 

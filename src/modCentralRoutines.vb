@@ -39,7 +39,7 @@ Module modCentralRoutines
     End Sub
 
     Public Function MaintainSecurity() As Boolean
-        Dim rsSec As New DataTable
+        Dim rsSec As DataTable
 
         rsSec = DataAccess.ExecuteSQL("SELECT * FROM globalsec where usercode = " & g_usercode)
 
@@ -56,7 +56,7 @@ Module modCentralRoutines
 
     End Sub
     Public Sub setCaptureID(ByVal userCode As String)
-        Dim rsSec As New DataTable
+        Dim rsSec As DataTable
         rsSec = DataAccess.ExecuteSQL("SELECT * FROM globalsec where usercode = " & Val(userCode))
 
         For Each row As DataRow In rsSec.Rows
