@@ -272,7 +272,7 @@ Partial Friend Class frmDataCaptured
     Private Sub frmDataCaptured_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         ' Records this form as the active form for the Artinsoft.VB6.Gui.ActivateHelper class.
         If Artinsoft.VB6.Gui.ActivateHelper.myActiveForm IsNot eventSender Then
-            Artinsoft.VB6.Gui.ActivateHelper.myActiveForm = CType(eventSender, Form)
+            Artinsoft.VB6.Gui.ActivateHelper.myActiveForm = eventSender
         End If
 
     End Sub

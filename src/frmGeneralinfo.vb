@@ -307,7 +307,7 @@ Friend Class frmGeneralInfo
 	Private Sub frmGeneralInfo_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 		' The helper's active form is reassigned only when a different form becomes active.
 		If Not Artinsoft.VB6.Gui.ActivateHelper.myActiveForm Is eventSender Then
-			Artinsoft.VB6.Gui.ActivateHelper.myActiveForm = CType(eventSender, System.Windows.Forms.Form)
+			Artinsoft.VB6.Gui.ActivateHelper.myActiveForm = eventSender
 		End If
 	End Sub
 	

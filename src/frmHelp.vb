@@ -33,7 +33,7 @@ Friend Class frmHelp
         ' Stores this form as the runtime helper's active form, only when another form is stored
         ' there.
         If Not Artinsoft.VB6.Gui.ActivateHelper.myActiveForm Is eventSender Then
-            Artinsoft.VB6.Gui.ActivateHelper.myActiveForm = CType(eventSender, System.Windows.Forms.Form)
+            Artinsoft.VB6.Gui.ActivateHelper.myActiveForm = eventSender
         End If
     End Sub
     WriteOnly Property FormSource() As String

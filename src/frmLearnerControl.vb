@@ -219,7 +219,7 @@ Partial Friend Class frmLearnerControl
     Private Sub frmLearnerControl_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 
         If Not Artinsoft.VB6.Gui.ActivateHelper.myActiveForm Is eventSender Then
-            Artinsoft.VB6.Gui.ActivateHelper.myActiveForm = CType(eventSender, System.Windows.Forms.Form)
+            Artinsoft.VB6.Gui.ActivateHelper.myActiveForm = eventSender
         End If
     End Sub
 

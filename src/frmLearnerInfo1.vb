@@ -313,7 +313,7 @@ Partial Friend Class frmLearnerInfo1
     End Sub
 	
     Private Sub frmLearnerInfo1_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
-        If Not Artinsoft.VB6.Gui.ActivateHelper.myActiveForm Is eventSender Then Artinsoft.VB6.Gui.ActivateHelper.myActiveForm = CType(eventSender, System.Windows.Forms.Form)
+        If Not Artinsoft.VB6.Gui.ActivateHelper.myActiveForm Is eventSender Then Artinsoft.VB6.Gui.ActivateHelper.myActiveForm = eventSender
     End Sub
 
     Private Sub Form_Load()
